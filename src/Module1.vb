@@ -712,7 +712,7 @@ GoNxt:
                 For i = 0 To ds.Tables(0).Rows.Count - 1
                     RecId = ds.Tables(0).Rows(i).Item("RecID").ToString
                     ' RecID goes into the SQL unquoted, so it must hold a number.
-                    str = "UPDATE OBTANO_OrderMDet set CloseRec=1 WHERE RecID=" & RecId
+                    str = "UPDATE YAAF_OrderMDet set CloseRec=1 WHERE RecID=" & RecId
                     upd.CommandText = str
                     upd.ExecuteNonQuery()
                 Next
@@ -829,7 +829,7 @@ GoNxt:
 
     End Sub
     ''' <summary>
-    ''' Runs STR on its own connection, then opens a second connection and runs a read on obtano
+    ''' Runs STR on its own connection, then opens a second connection and runs a read on yaaf
     ''' as a check. Returns True only when both succeed, so False can also mean the statement ran
     ''' but the read after it failed. An empty TempCnString falls back to cnString.
     ''' </summary>
@@ -850,7 +850,7 @@ GoNxt:
             Dim conn1 As New OleDbConnection
             conn1 = New OleDbConnection(TempCnString)
             conn1.Open()
-            cmd = New OleDbCommand("select * from obtano", conn1)
+            cmd = New OleDbCommand("select * from yaaf", conn1)
             cmd.ExecuteNonQuery()
             conn1.Close()
             addToLog("read after upd: success!!")

@@ -43,7 +43,7 @@ Friend Class frmEditConf
         Dim s As String = "UPDATE Configurations " & _
                         "SET Uid='" + Replace(Uid, "'", "''") + "', Pwd='" + Replace(Pwd, "'", "''") + "', dbSqlName='" + Replace(dbSqlName, "'", "''") + "', ServerName='" + Replace(ServerName, "'", "''") + "'"
 
-        ExecuteData(s, "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\" & "yaaf.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Persist Security Info=False")
+        ExecuteData(s, "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\" & "obtano.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Persist Security Info=False")
         Me.Close()
     End Sub
 

@@ -537,7 +537,7 @@ Public Class frmOrderH
                         myCmd.ExecuteNonQuery()
 
                         '''''''''''''''''''''
-                        Dim spkg As String = GetYaafSpkHstr(OrderList.Items(i).SubItems(2).Text)
+                        Dim spkg As String = GetObtanoSpkHstr(OrderList.Items(i).SubItems(2).Text)
                         If spkg = "" Or OrderList.Items(i).SubItems(11).Text = spkg Then
                             spkg = OrderList.Items(i).SubItems(11).Text
                         ElseIf (InStr(OrderList.Items(i).SubItems(11).Text, "IXVIRO") > 0 And InStr(spkg, "לקוח") > 0) Then
@@ -557,7 +557,7 @@ Public Class frmOrderH
                 ' The list is cleared before Close so FormClosing sees no rows and does not ask to
                 ' save again.
                 OrderList.Items.Clear()
-                UpdYaafOrderH()
+                UpdObtanoOrderH()
                 Me.Close()
             Catch ex As Exception
                 ' The list is not cleared on this path, so the closing prompt still offers to

@@ -1,0 +1,35 @@
+''' <summary>Job 1 and 3: the start behind the licence check, the licence prompt, the window menu.</summary>
+Public Class StartTests
+    <Fact>
+    Public Sub StartOpensMainWindowWithItsScreens()
+        Ui(Sub()
+               Dim main = StartProgram()
+               Assert.Contains("Database=IxraTor", cnString)
+               Assert.True(main.Visible)
+               Assert.True(main.MainMenu1.Items.Count > 0)
+               Dim seeH = OpenFromToolbar(Of frmSeeH)("seeh")
+               Dim orderH = OpenFromToolbar(Of frmOrderH)("orderh")
+               Assert.Equal(2, main.TabControl1.TabPages.Count)
+               main.menuMaxAllWindows_Click(Nothing, EventArgs.Empty)
+               Assert.Equal(FormWindowState.Maximized, seeH.WindowState)
+               main.menuMinAllWindows_Click(Nothing, EventArgs.Empty)
+               Assert.Equal(FormWindowState.Minimized, orderH.WindowState)
+               main.menuCloseAllWindows_Click(Nothing, EventArgs.Empty)
+               Application.DoEvents()
+               Assert.Empty(main.MdiChildren)
+               Assert.Equal(0, main.TabControl1.TabPages.Count)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LicencePromptRefusesAPassword()
+        Ui(Sub()
+               StartProgram()
+               OnDialog(Of frmInputBox)(Sub(f)
+                                            f.TextBox1.Text = "1234"
+                                            f.cmdOk.PerformClick()
+                                        End Sub)
+               Assert.False(get_pass())
+           End Sub)
+    End Sub
+End Class
