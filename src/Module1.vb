@@ -452,17 +452,12 @@ GoNxt:
                 avNum = ds.Tables(0).Rows(0).Item("av").ToString
                 ds.Dispose()
                 da.Dispose()
-                ' tbl is placed in the SQL unquoted, so it must be a table name from the program,
-                ' not user text. The delete always matches on son and orderNum, whatever fld is.
-                str = "delete * from " & tbl & " where son='" & Replace(son, "'", "''") & "' AND orderNum='" & Replace(orderNum, "'", "''") & "'"
-                ExecuteDataLog(str)
-
-                str = "SELECT * from " & tbl & " where av='" & Replace(avNum, "'", "''") & "' AND orderNum='" & Replace(orderNum, "'", "''") & "'"
+                str = "SELECT * from " & tbl & " where av='" & Replace(avNum, "'", "''") & "' AND orderNum='" & Replace(orderNum, "'", "''") & "' AND son<>'" & Replace(son, "'", "''") & "'"
                 Dim da1 As New OleDb.OleDbDataAdapter(str, cnString)
                 Dim ds1 As New DataSet
                 da1.Fill(ds1)
-                ' Only when no row is left for this av and orderNum is the work record updated.
-                ' Otherwise the marker is left as it was.
+                ' Only when no other son's row is left for this av and orderNum is the work record
+                ' updated. Otherwise the marker is left as it was.
                 If ds1.Tables(0).Rows.Count = 0 Then
                     ds1.Dispose()
                     da1.Dispose()
@@ -472,15 +467,18 @@ GoNxt:
                         ExecuteDataLog(str)
                     Else
                         ' Hands off to UpdateAvGETHstr, which looks up son and orderNum in tbl
-                        ' again.
+                        ' again, so this son's rows are deleted only after it.
                         UpdateAvGETHstr(tbl, son, orderNum, starStr)
 
                     End If
-                    Exit Sub
                 Else
                     ds1.Dispose()
                     da1.Dispose()
                 End If
+                ' tbl is placed in the SQL unquoted, so it must be a table name from the program,
+                ' not user text. The delete always matches on son and orderNum, whatever fld is.
+                str = "delete * from " & tbl & " where son='" & Replace(son, "'", "''") & "' AND orderNum='" & Replace(orderNum, "'", "''") & "'"
+                ExecuteDataLog(str)
             End If
 
         Catch ex As Exception

@@ -188,9 +188,9 @@ Public Class frmGetH
 
     ''' <summary>
     ''' For a line ordered for a parent assembly (its YAAF_OrderHNotes row), the parent's
-    ''' [יעף קב קשיחים] gets "*orderNum" once hardware of that order is received; when none of
-    ''' the routing's lines in that order is still open, DeleteFromAv drops its notes rows and,
-    ''' when none is left for the parent, marks the order with no star.
+    ''' [יעף קב קשיחים] gets "*orderNum" once hardware of that order is received. When none of
+    ''' the routing's lines in that order is still open, DeleteFromAv drops its notes rows, with
+    ''' starStr "" for the entry of the order once no row is left for the parent.
     ''' </summary>
     Private Sub updAvMarkers()
         For i As Integer = 0 To GetList.Items.Count - 1

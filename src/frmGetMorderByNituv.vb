@@ -38,7 +38,7 @@ Friend Class frmGetMorderByNituv
                 Label2.Visible = False
             Else
                 selLine = "select * from SeeOrderM where CloseRec=0 And qty>0 AND NituvNum=?"
-                Me.DataGridView1.Columns.Item("NituvNumCol").Visible = False
+                Me.DataGridView1.Columns.Item("nituvNumCol").Visible = False
                 cmdByCust.Visible = False
                 CmdByOrderNum.Visible = False
             End If

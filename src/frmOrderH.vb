@@ -205,7 +205,7 @@ Public Class frmOrderH
             If price.Text = "" Or Not IsNumeric(price.Text) Then
                 price.Text = "0"
             End If
-            ' Edit mode is set only by ItemActivate's "Edit" path. Only the quantity column of the
+            ' Edit mode is set only by ItemActivate's "EditQty" path. Only the quantity column of the
             ' stored row changes. Part number, routing, price and note in the row stay as they
             ' were.
             If Not hardNum.Enabled Then
@@ -549,6 +549,10 @@ Public Class frmOrderH
                         Else
                             spkg = OrderList.Items(i).SubItems(11).Text
                         End If
+                        Dim updSpk As New OleDb.OleDbCommand("UPDATE [נתוני עבודה] set [נתוני עבודה].[יעף ספק קשיחים]=? WHERE [נתוני עבודה].[מס ניתוב]=? AND [נתוני עבודה].[כמ R/C]>=0", MyConnection)
+                        updSpk.Parameters.AddWithValue("@spkg", spkg)
+                        updSpk.Parameters.AddWithValue("@NituvNum", OrderList.Items(i).SubItems(2).Text)
+                        updSpk.ExecuteNonQuery()
                         '''''''''''''''''''''
                     End If
                 Next
@@ -597,7 +601,7 @@ Public Class frmOrderH
 
 
     ''' <summary>
-    ''' FrmDocLine reports its choice through y_n as "Del" or "Edit".
+    ''' FrmDocLine reports its choice through y_n as "Del" or "EditQty".
     ''' </summary>
     Private Sub OrderList_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrderList.ItemActivate
         If OrderList.FocusedItem Is Nothing Then Exit Sub
@@ -610,7 +614,7 @@ Public Class frmOrderH
             OList_FocusedItem_Index = -1
             ' The totals are recomputed for the part number now in hardNum.
             sumWork()
-        ElseIf y_n = "Edit" Then
+        ElseIf y_n = "EditQty" Then
             OList_FocusedItem_Index = OrderList.FocusedItem.Index
             hardNum.Text = OrderList.FocusedItem.SubItems(0).Text
             WorkNum.Text = OrderList.FocusedItem.SubItems(1).Text
@@ -645,7 +649,7 @@ Public Class frmOrderH
     End Sub
 
     ''' <summary>
-    ''' With rows present, this deletes the current export file.
+    ''' With rows present, this writes the list afresh to the order's Excel file.
     ''' </summary>
     Private Sub cmdXLS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdXLS.Click
         Try
@@ -654,6 +658,7 @@ Public Class frmOrderH
                 Exit Sub
             End If
             If System.IO.File.Exists(xlsName) Then System.IO.File.Delete(xlsName)
+            WriteXlsList(OrderList, Me, True, xlsName)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)

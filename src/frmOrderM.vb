@@ -217,9 +217,9 @@ Public Class frmOrderM
             item.SubItems.Add(NituvNum.Text) '2. routing
             item.SubItems.Add(Qty.Text) '3. qty
             item.SubItems.Add(CStr(Mcode)) '4. material code
-            item.SubItems.Add(sugName1.Text) '5.
-            item.SubItems.Add(sugName2.Text) '6.
-            item.SubItems.Add(sugDet.Text) '7.
+            item.SubItems.Add(sugName1.Text) '5. type
+            item.SubItems.Add(sugName2.Text) '6. description
+            item.SubItems.Add(sugDet.Text) '7. dimensions
             item.SubItems.Add(av) '8. parent routing
             item.SubItems.Add(row.Item("מספר פריט").ToString) '9. item
             item.SubItems.Add(row.Item("לקוח").ToString) '10. cust
@@ -252,7 +252,7 @@ Public Class frmOrderM
     ''' <summary>
     ''' Returns to the routing stage, clears every entry field and resets the supplier choice.
     ''' </summary>
-    Public Sub clearSug()
+    Private Sub clearSug()
         NituvNum.Enabled = True
         WorkNum.Enabled = True
         cmdCont2.Enabled = True

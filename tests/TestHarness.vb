@@ -21,12 +21,22 @@ Public Module TestHarness
     Private uiThread As Thread
     Private poll As System.Windows.Forms.Timer
 
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Sub _exit(ByVal status As Integer)
+    End Sub
+
     ''' <summary>Runs body on the UI thread and rethrows what it threw.</summary>
     Public Sub Ui(ByVal body As Action)
         If uiThread Is Nothing Then
+            ' Mono's libgdiplus may crash freeing the forms' fonts when the process ends; the
+            ' results are out by then, so the process ends at once with the runner's exit code.
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() _exit(Environment.ExitCode)
             uiThread = New Thread(Sub()
-                                      ' An error in an event handler fails the test instead of closing every window.
-                                      AddHandler Application.ThreadException, Sub(s, e) uiErrors.Add(e.Exception)
+                                      ' An error in the program's event handlers fails the test instead of closing
+                                      ' every window; Mono's own X11 slips (no program frame) are let pass.
+                                      AddHandler Application.ThreadException, Sub(s, e)
+                                                                                  If e.Exception.StackTrace.Contains("IxraTor.") Then uiErrors.Add(e.Exception)
+                                                                              End Sub
                                       For Each a In work.GetConsumingEnumerable()
                                           a()
                                       Next

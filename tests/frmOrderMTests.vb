@@ -81,6 +81,9 @@ Public Class frmOrderMTests
                Dim seeM = OpenFromToolbar(Of frmSeeM)("seem")
                Assert.Equal({"מוט", "פח"}, DirectCast(seeM.sugName1.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(x) x(0).ToString()).ToArray())
                Assert.Equal({"תאור מוט", "תאור פח"}, DirectCast(seeM.sugName2.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(x) x(0).ToString()).ToArray())
+               MainForm.MenuMOpenRec_Click(Nothing, EventArgs.Empty)
+               Dim openLines = MainForm.MdiChildren.OfType(Of frmSeeMopenLines)().Last()
+               Assert.Equal(2, openLines.BindingNavigator1.BindingSource.Count)
            End Sub)
     End Sub
 
