@@ -19,7 +19,7 @@ Friend Class frmEditConf
         On Error Resume Next
         ' OpenMode.Output rewrites the whole file. The two blank lines come first, so the document
         ' and spreadsheet folders are always the third and fourth lines.
-        FileOpen(1, My.Application.Info.DirectoryPath & "\conf.dat", OpenMode.Output)
+        FileOpen(1, My.Application.Info.DirectoryPath & "\Conf.DAT", OpenMode.Output)
         dbSqlName = txtdbSqlName.Text
         ServerName = txtServerName.Text
         Uid = txtUid.Text

@@ -447,7 +447,7 @@ Public Class frmQ
             Try
                 Dim sCmd As String
                 Dim todayDate As Date
-                todayDate = Today()
+                todayDate = CDate(aDate.Text)
                 Me.Cursor = Cursors.WaitCursor
                 sCmd = "UPDATE YAAF_Q SET ansDoc=?, ans=1, ansDate=? where ID=" & lblID.Text
                 sqlCmd.CommandText = sCmd
@@ -462,7 +462,7 @@ Public Class frmQ
                     ' This must reproduce the marker from the question save exactly. lblqdate is
                     ' reformatted to yyyy-MM-dd for that reason. If the text differs in any way,
                     ' nothing is removed and the old marker stays in the notes.
-                    newstr = ReplaceFirst(newstr, "**" & Replace(lblaqnum.Text, "'", "''") & "-" & lblqdate.Text, "")
+                    newstr = ReplaceFirst(newstr, "**" & lblaqnum.Text & "-" & lblqdate.Text, "")
                 End If
                 ' This overwrites the whole notes column with the rebuilt text. When getQstr
                 ' returns an empty string, the column is written as empty.

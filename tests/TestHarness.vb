@@ -69,9 +69,10 @@ Public Module TestHarness
         RunScript(Path.Combine(ProgramDir, "IxraTor.db"), "IxraTor.sql")
         RunScript(Path.Combine(ProgramDir, "obtano.mdb"), "obtano.sql")
         Dim xls As String = Path.Combine(ProgramDir, "xls")
-        If Directory.Exists(xls) Then Directory.Delete(xls, True)
-        Directory.CreateDirectory(xls)
-        Directory.CreateDirectory(Path.Combine(ProgramDir, "gb"))
+        For Each folder In {xls, Path.Combine(ProgramDir, "gb")}
+            If Directory.Exists(folder) Then Directory.Delete(folder, True)
+            Directory.CreateDirectory(folder)
+        Next
         File.WriteAllText(Path.Combine(ProgramDir, "Conf.DAT"), vbCrLf & vbCrLf & ProgramDir & vbCrLf & xls & vbCrLf)
         docpath = ProgramDir
         XlsPath = xls
@@ -86,6 +87,10 @@ Public Module TestHarness
         ' The main window ends the process when it closes, so one stays for all the tests; each
         ' test starts with its screens closed (a save prompt is answered No).
         If MainForm Is Nothing Then MainForm = New frmMainNew()
+        ' Under Mono a screen closed with the pointer over it fails to set the cursor, and one
+        ' closed before its messages were pumped keeps its tab.
+        Cursor.Position = New Drawing.Point(0, 0)
+        Application.DoEvents()
         For Each child In MainForm.MdiChildren
             OnMsgBox(DialogResult.No)
             child.Close()
@@ -128,7 +133,8 @@ Public Module TestHarness
                 If i >= 0 Then
                     Dim act As Action(Of Form) = pending(i).Value
                     pending.RemoveAt(i)
-                    act(f)
+                    ' Run from the dialog's own message loop, so that a dialog it opens is answered too.
+                    f.BeginInvoke(act, f)
                 ElseIf TypeOf f Is frmMsgbox AndAlso DirectCast(f, frmMsgbox).cmdOk.Visible Then
                     f.Close()
                 End If
