@@ -63,6 +63,9 @@ Friend Class FrmSeeQDet
         q.tabPag = newPag
         ' This links the child to this form's tab, so closing the child returns the user here.
         q.ParentTabPage = tabPag
+        ' Set before Show as well as in the screen's Load: Mono hangs, or leaves a window
+        ' behind, when an MDI child gets its parent only after its window is made.
+        q.MdiParent = MainForm
         q.Show()
         q.cmdClose.Focus()
         MainForm.TabControl1.SelectedTab = newPag

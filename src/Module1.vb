@@ -153,6 +153,9 @@ GoNxt:
             tb.Text = f.Text
             tb.Show()
             f.tabPag = tb
+            ' Set before Show as well as in the screen's Load: Mono hangs, or leaves a window
+            ' behind, when an MDI child gets its parent only after its window is made.
+            f.MdiParent = MainForm
             f.Show()
             MainForm.TabControl1.SelectedTab = tb
             Return tb
@@ -174,6 +177,7 @@ GoNxt:
             tb.Text = f.Text
             tb.Show()
             f.tabPag = tb
+            f.MdiParent = MainForm
             f.Show()
             MainForm.TabControl1.SelectedTab = tb
             Return tb
@@ -196,6 +200,7 @@ GoNxt:
             tb.Text = f.Text
             tb.Show()
             f.tabPag = tb
+            f.MdiParent = MainForm
             f.Show()
             MainForm.TabControl1.SelectedTab = tb
             Return tb
@@ -217,6 +222,7 @@ GoNxt:
             tb.Text = f.Text
             tb.Show()
             f.tabPag = tb
+            f.MdiParent = MainForm
             f.Show()
             MainForm.TabControl1.SelectedTab = tb
             Return tb

@@ -123,6 +123,9 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        ' Set before Show as well as in the screen's Load: Mono hangs, or leaves a window
+        ' behind, when an MDI child gets its parent only after its window is made.
+        frm.MdiParent = MainForm
         frm.Show()
         ' Selecting the new tab raises SelectedIndexChanged, which focuses the child at the same
         ' index.
@@ -138,6 +141,7 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
     End Sub
@@ -150,6 +154,7 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
     End Sub
@@ -162,6 +167,7 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
 
@@ -175,6 +181,7 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
     End Sub
@@ -187,6 +194,7 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
     End Sub
@@ -199,6 +207,7 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
     End Sub
@@ -211,6 +220,7 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
     End Sub
@@ -227,6 +237,7 @@ Public Class frmMainNew
         tpg.Show()
         frm.tabPag = tpg
 
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
 
@@ -242,6 +253,7 @@ Public Class frmMainNew
         tpg.Show()
         frm.tabPag = tpg
 
+        frm.MdiParent = MainForm
         frm.Show()
         Me.TabControl1.SelectedTab = tpg
 
@@ -262,6 +274,7 @@ Public Class frmMainNew
         tpg.Text = frm.Text
         tpg.Show()
         frm.tabPag = tpg
+        frm.MdiParent = MainForm
         frm.Show()
         MainForm.TabControl1.SelectedTab = tpg
         ' The window state is set after Show, so the form first appears in its default state and

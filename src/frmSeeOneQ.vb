@@ -115,6 +115,9 @@ Public Class frmSeeOneQ
         tabPag.Show()
         f.tabPag = tabPag
 
+        ' Set before Show as well as in the screen's Load: Mono hangs, or leaves a window
+        ' behind, when an MDI child gets its parent only after its window is made.
+        f.MdiParent = MainForm
         f.Show()
         f.cmdaOk.Focus()
         MainForm.TabControl1.SelectedTab = tabPag

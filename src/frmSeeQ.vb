@@ -76,6 +76,9 @@ Partial Public Class frmSeeQ
             tabPage1.Text = srchQ.Text
             tabPage1.Show()
             srchQ.tabPag = tabPage1
+            ' Set before Show as well as in the screen's Load: Mono hangs, or leaves a window
+            ' behind, when an MDI child gets its parent only after its window is made.
+            srchQ.MdiParent = MainForm
             srchQ.Show()
             srchQ.paintCells()
             MainForm.TabControl1.SelectedTab = tabPage1
@@ -94,6 +97,7 @@ Partial Public Class frmSeeQ
         tabPage1.Text = srchQ.Text
         tabPage1.Show()
         srchQ.tabPag = tabPage1
+        srchQ.MdiParent = MainForm
         srchQ.Show()
         srchQ.paintCells()
         MainForm.TabControl1.SelectedTab = tabPage1
@@ -150,6 +154,7 @@ Partial Public Class frmSeeQ
         tabPage1.Text = srchQ.Text
         tabPage1.Show()
         srchQ.tabPag = tabPage1
+        srchQ.MdiParent = MainForm
         srchQ.Show()
         srchQ.paintCells()
         MainForm.TabControl1.SelectedTab = tabPage1
