@@ -102,11 +102,11 @@ Friend Class FrmOrderHDet
                     Me.Close()
                     MainForm.TabControl1.SelectedTab = frm
                 Case "SeeOrder"
-                    frm = seeFrmSeeGetHDet("select * from seeOrderh where orderNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("orderNum").Value) & "'", "שורות להזמנה " & Me.DataGridView1.CurrentRow.Cells("orderNum").Value, Me.ParentTabPage)
+                    frm = seeFrmOrderHDet("select * from seeOrderh where orderNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("orderNum").Value) & "'", "שורות להזמנה " & Me.DataGridView1.CurrentRow.Cells("orderNum").Value, Me.ParentTabPage)
                     Me.Close()
                     MainForm.TabControl1.SelectedTab = frm
                 Case "SeeOrdersWork"
-                    frm = seeFrmSeeGetHDet("select * from seeOrderh where workNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("workNum").Value) & "'", "שורות בהזמנות לפי מספר עבודה " & Me.DataGridView1.CurrentRow.Cells("workNum").Value, Me.ParentTabPage)
+                    frm = seeFrmOrderHDet("select * from seeOrderh where workNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("workNum").Value) & "'", "שורות בהזמנות לפי מספר עבודה " & Me.DataGridView1.CurrentRow.Cells("workNum").Value, Me.ParentTabPage)
                     Me.Close()
                     Me.Close()
                     MainForm.TabControl1.SelectedTab = frm

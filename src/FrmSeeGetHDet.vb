@@ -105,14 +105,14 @@ Friend Class FrmSeeGetHDet
                     Me.Close()
                     MainForm.TabControl1.SelectedTab = tabPages
                 Case "SeeOrder"
-                    tabPages = Module1.seeFrmSeeGetHDet("select * from seeGetHDet where orderNum='" & _
+                    tabPages = Module1.seeFrmOrderHDet("select * from seeOrderh where orderNum='" & _
                                    Replace(Convert.ToString(DataGridView1.CurrentRow.Cells("orderNum").Value), "'", "''") & "'", "שורות להזמנה " & _
                                    DataGridView1.CurrentRow.Cells("orderNum").Value, ParentTabPage)
                     Me.Close()
                     MainForm.TabControl1.SelectedTab = tabPages
 
                 Case "SeeOrdersWork"
-                    tabPages = Module1.seeFrmSeeGetHDet("select * from seeGetHDet where workNum='" & _
+                    tabPages = Module1.seeFrmOrderHDet("select * from seeOrderh where workNum='" & _
                                    Replace(Convert.ToString(DataGridView1.CurrentRow.Cells("workNum").Value), "'", "''") & "'", "שורות בהזמנות לפי מספר עבודה " & _
                                    DataGridView1.CurrentRow.Cells("workNum").Value, ParentTabPage)
                     Me.Close()

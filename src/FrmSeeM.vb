@@ -146,6 +146,9 @@ Public Class frmSeeM
             orderheadTab.Text = frmOrderMHead.Text
             orderheadTab.Show()
             frmOrderMHead.tabPag = orderheadTab
+            ' Set before Show as well as in the screen's Load: Mono hangs, or leaves a window
+            ' behind, when an MDI child gets its parent only after its window is made.
+            frmOrderMHead.MdiParent = MainForm
             frmOrderMHead.Show()
             MainForm.TabControl1.SelectedTab = orderheadTab
         Else
@@ -465,6 +468,7 @@ Public Class frmSeeM
         GetMHeadTab.Text = frmGetMHead.Text
         GetMHeadTab.Show()
         frmGetMHead.tabPag = GetMHeadTab
+        frmGetMHead.MdiParent = MainForm
         frmGetMHead.Show()
         MainForm.TabControl1.SelectedTab = GetMHeadTab
 
@@ -485,6 +489,7 @@ Public Class frmSeeM
         orderMlistTab.Text = frmOrderMlist.Text
         orderMlistTab.Show()
         frmOrderMlist.tabPag = orderMlistTab
+        frmOrderMlist.MdiParent = MainForm
         frmOrderMlist.Show()
         MainForm.TabControl1.SelectedTab = orderMlistTab
 
@@ -505,6 +510,7 @@ Public Class frmSeeM
         GetMlistTab.Text = frmGetMlist.Text
         GetMlistTab.Show()
         frmGetMlist.tabPag = GetMlistTab
+        frmGetMlist.MdiParent = MainForm
         frmGetMlist.Show()
         MainForm.TabControl1.SelectedTab = GetMlistTab
 
@@ -583,6 +589,7 @@ Public Class frmSeeM
         GetMDetTab.Text = frmSumDet.Text
         GetMDetTab.Show()
         frmSumDet.tabPag = GetMDetTab
+        frmSumDet.MdiParent = MainForm
         frmSumDet.Show()
         frmSumDet.paintCells()
         MainForm.TabControl1.SelectedTab = GetMDetTab

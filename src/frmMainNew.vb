@@ -24,9 +24,6 @@ Public Class frmMainNew
     Private Sub frmMainNew_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         End
     End Sub
-    Private Sub frmMainNew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        System.Windows.Forms.Application.AddMessageFilter(New DisposedWindowFilter)
-    End Sub
     ''סגירת כל הטפסים הפתוחים
     Public Sub menuCloseAllWindows_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles menuCloseAllWindows.Click
         Dim s As System.Windows.Forms.Form

@@ -90,6 +90,7 @@ Friend Class FrmOrderHead
 
     Sub GetDataBind(ByVal str As String)
         Try
+            lblPrevSql = str
             Dim da1 As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(str, cnString)
             Dim ds1 As DataSet = New DataSet
             da1.Fill(ds1)
@@ -120,8 +121,7 @@ Friend Class FrmOrderHead
 
     Sub DataBind(ByVal str As String)
         Try
-            ' Stored before the query runs, so Refresh repeats it even if it failed. GetDataBind
-            ' queries are never stored here.
+            ' Stored before the query runs, so Refresh repeats it even if it failed.
             lblPrevSql = str
             Dim da1 As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(str, cnString)
             Dim ds1 As DataSet = New DataSet

@@ -140,6 +140,9 @@ Public Class frmSeeH
             newTab.Show()
 
             newFrm.tabPag = newTab
+            ' Set before Show as well as in the screen's Load: Mono hangs, or leaves a window
+            ' behind, when an MDI child gets its parent only after its window is made.
+            newFrm.MdiParent = MainForm
             newFrm.Show()
 
             ' Newly opened results are brought to the front.
@@ -236,6 +239,7 @@ Public Class frmSeeH
         newTab.Show()
 
         newFrm.tabPag = newTab
+        newFrm.MdiParent = MainForm
         newFrm.Show()
 
         MainForm.TabControl1.SelectedTab = newTab
@@ -261,6 +265,7 @@ Public Class frmSeeH
         newTab.Show()
 
         newFrm.tabPag = newTab
+        newFrm.MdiParent = MainForm
         newFrm.Show()
 
         MainForm.TabControl1.SelectedTab = newTab
@@ -288,6 +293,7 @@ Public Class frmSeeH
         newTab.Show()
 
         newFrm.tabPag = newTab
+        newFrm.MdiParent = MainForm
         newFrm.Show()
 
         MainForm.TabControl1.SelectedTab = newTab
@@ -354,6 +360,7 @@ Public Class frmSeeH
 
         newFrm.tabPag = newTab
         ' paintCells runs after Show, on the form that is already displayed.
+        newFrm.MdiParent = MainForm
         newFrm.Show()
         ' צבע תאים רלונטים
         newFrm.paintCells()

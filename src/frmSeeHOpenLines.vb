@@ -62,7 +62,7 @@ Friend Class frmSeeHOpenLines
 
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         Try
-            If DataGridView1.CurrentRow.Cells("sumQty").Value.ToString <> "" Then CMsgBox("לא ניתן לעדכן" & vbCrLf & "התקבלה כמות חלקית")
+            If DataGridView1.CurrentRow.Cells("sumQty").Value.ToString <> "" Then CMsgBox("לא ניתן לעדכן" & vbCrLf & "התקבלה כמות חלקית") : Exit Sub
             Dim frm As New frmEditOneOH
             frm.OHLineID = DataGridView1.CurrentRow.Cells("OHLineID").Value
             frm.databind()

@@ -110,10 +110,6 @@ Public Class frmQTests
                s.cmdlistQ.PerformClick()
                Application.DoEvents()
                Dim d = MainForm.MdiChildren.OfType(Of FrmSeeQDet)().Last()
-               ' Under Mono a new MDI child that sets its MdiParent in Load hangs while the active child
-               ' is maximized (FrmSeeQDet opens maximized).
-               d.WindowState = FormWindowState.Normal
-               Application.DoEvents()
                GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.DataGridView1, {New DataGridViewCellEventArgs(1, 0)})
                Dim one = MainForm.MdiChildren.OfType(Of frmSeeOneQ)().Last()
                Assert.Equal("N100", one.lblqNituv.Text)
