@@ -1,4 +1,4 @@
-''' <summary>Job 1 and 3: the start behind the licence check, the licence prompt, the window menu.</summary>
+''' <summary>Jobs 1, 3 and 13: the start behind the licence check, the licence prompt, the window menu, About.</summary>
 Public Class StartTests
     <Fact>
     Public Sub StartOpensMainWindowWithItsScreens()
@@ -19,6 +19,14 @@ Public Class StartTests
                Application.DoEvents()
                Assert.Empty(main.MdiChildren)
                Assert.Equal(tabs, main.TabControl1.TabPages.Count)
+               Dim about As String = ""
+               OnDialog(Of frmAbout)(Sub(f)
+                                         about = f.msg.Text
+                                         f.cmdOk.PerformClick()
+                                     End Sub)
+               main.menuAbout_Click(Nothing, EventArgs.Empty)
+               ' The name and version are the running program's (here the test runner's).
+               Assert.Matches("^.+\r\nגרסה [0-9.]+$", about)
            End Sub)
     End Sub
 

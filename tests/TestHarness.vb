@@ -168,7 +168,8 @@ Public Module TestHarness
     ''' <summary>Reads the program's database.</summary>
     Public Function Query(ByVal sql As String) As DataTable
         Dim t As New DataTable
-        Using da As New SqliteDataAdapter(sql, "Data Source=" & Path.Combine(ProgramDir, "IxraTor.db"))
+        Using cn As New SqliteConnection("Data Source=" & Path.Combine(ProgramDir, "IxraTor.db")), cmd As New SqliteCommand(sql, cn), da As New SqliteDataAdapter(cmd)
+            cn.Open()
             da.Fill(t)
         End Using
         Return t

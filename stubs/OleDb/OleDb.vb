@@ -165,6 +165,7 @@ Namespace Global.System.Data.OleDb
 
     Public Class OleDbDataAdapter
         Friend Inner As SqliteDataAdapter
+        Friend Builder As SqliteCommandBuilder
         Public ReadOnly Property SelectCommand As OleDbCommand
 
         Public Sub New(ByVal selectCommandText As String, ByVal selectConnectionString As String)
@@ -177,23 +178,37 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Function Fill(ByVal dataSet As DataSet) As Integer
-            SelectCommand.CopyTo(Inner.SelectCommand)
-            Return Inner.Fill(dataSet)
+            Return Run(Function() Inner.Fill(dataSet))
         End Function
 
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
-            SelectCommand.CopyTo(Inner.SelectCommand)
-            Return Inner.Fill(dataSet, srcTable)
+            Return Run(Function() Inner.Fill(dataSet, srcTable))
         End Function
 
         Public Function Update(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
-            SelectCommand.CopyTo(Inner.SelectCommand)
-            Return Inner.Update(dataSet, srcTable)
+            Return Run(Function() Inner.Update(dataSet, srcTable))
         End Function
 
         Public Sub Dispose()
             Inner.Dispose()
         End Sub
+
+        ' Runs the work on an open connection and lets SQLite's prepared statements go before the
+        ' connection closes: statements left to the garbage collector after their connection has
+        ' closed make Mono.Data.Sqlite free the database twice.
+        Private Function Run(ByVal work As Func(Of Integer)) As Integer
+            Dim cn As SqliteConnection = Inner.SelectCommand.Connection
+            Dim opened As Boolean = cn.State <> ConnectionState.Open
+            If opened Then cn.Open()
+            Try
+                SelectCommand.CopyTo(Inner.SelectCommand)
+                Return work()
+            Finally
+                Inner.SelectCommand.CommandText = ""
+                If Builder IsNot Nothing Then Builder.RefreshSchema()
+                If opened Then cn.Close()
+            End Try
+        End Function
     End Class
 
     ' Gives the adapter's Update the INSERT/UPDATE/DELETE that SQLite builds from its SELECT.
@@ -202,6 +217,7 @@ Namespace Global.System.Data.OleDb
 
         Public Sub New(ByVal adapter As OleDbDataAdapter)
             Inner = New SqliteCommandBuilder(adapter.Inner)
+            adapter.Builder = Inner
         End Sub
     End Class
 
