@@ -50,8 +50,6 @@ Module Share_Module
         f.Text = "הפעלת התוכנה"
         f.Label1.Text = vbCrLf & "הקש סיסמת הפעלה"
         f.TextBox1.PasswordChar = "*"c
-        y_n = ""
-        getdet(0) = ""
         f.ShowDialog()
         f.Dispose()
         Return False

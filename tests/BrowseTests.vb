@@ -52,13 +52,6 @@ Public Class BrowseTests
         Return MainForm.MdiChildren.OfType(Of T)().LastOrDefault()
     End Function
 
-    Private Sub OnCalendar(ByVal d As Date)
-        OnDialog(Of frmCalendar)(Sub(c)
-                                     c.MonthCalendar1.SetDate(d)
-                                     c.DialogResult = DialogResult.OK
-                                 End Sub)
-    End Sub
-
     Private Sub OnInput(ByVal text As String)
         OnDialog(Of frmInputBox)(Sub(b)
                                      b.TextBox1.Text = text

@@ -51,17 +51,6 @@ Public Class DataTests
         Exec(ins, "N2", "W1", "A2", "לקוח", "PO1", 2, "")
     End Sub
 
-    Private Function Marker(ByVal col As String, ByVal nituv As String) As String
-        Return Query("SELECT [" & col & "] FROM [נתוני עבודה] WHERE [מס ניתוב]='" & nituv & "'").Rows(0)(0).ToString()
-    End Function
-
-    Private Sub PickDate(ByVal d As Date)
-        OnDialog(Of frmCalendar)(Sub(c)
-                                     c.MonthCalendar1.SetDate(d)
-                                     c.DialogResult = DialogResult.OK
-                                 End Sub)
-    End Sub
-
     ' frmOrderH's head through OleDbCommandBuilder and its ID read back, UpdObtanoOrderH's
     ' "SET t.col=t.col + '...'", frmSeeH's date search, and the "delete * from" of DeleteFromAv as
     ' frmGetH calls it.
@@ -72,7 +61,7 @@ Public Class DataTests
                WorkData()
                Exec("INSERT INTO YAAF_OrderHHead (orderNum) VALUES ('900000001')")
                Dim f = OpenFromToolbar(Of frmOrderH)("orderh")
-               PickDate(New Date(2024, 3, 5))
+               OnCalendar(New Date(2024, 3, 5))
                f.cmdCalendar.PerformClick()
                f.RadioSpkCust.Checked = True
                f.NituvNum.Text = "N1"
@@ -88,7 +77,7 @@ Public Class DataTests
                Assert.Equal("900000002,", Marker("יעף הז קשיחים", "N1"))
 
                Dim s = OpenFromToolbar(Of frmSeeH)("seeh")
-               PickDate(New Date(2024, 3, 5))
+               OnCalendar(New Date(2024, 3, 5))
                s.OrderDateRadio.Checked = True
                s.cmdFinfOrderHead.PerformClick()
                Application.DoEvents()

@@ -145,6 +145,14 @@ Public Module TestHarness
         Next
     End Sub
 
+    ''' <summary>The next frmCalendar picks d and is closed with OK.</summary>
+    Public Sub OnCalendar(ByVal d As Date)
+        OnDialog(Of frmCalendar)(Sub(c)
+                                     c.MonthCalendar1.SetDate(d)
+                                     c.cmdOk.PerformClick()
+                                 End Sub)
+    End Sub
+
     ''' <summary>Opens the main window's screen whose toolbar Tag is given, and returns it.</summary>
     Public Function OpenFromToolbar(Of T As Form)(ByVal tag As String) As T
         Dim item = MainForm.tbToolBar.Items.Cast(Of ToolStripItem)().First(Function(b) CStr(b.Tag) = tag)
@@ -164,6 +172,11 @@ Public Module TestHarness
             cmd.ExecuteNonQuery()
         End Using
     End Sub
+
+    ''' <summary>A work-data marker column of the routing.</summary>
+    Public Function Marker(ByVal col As String, ByVal nituv As String) As String
+        Return Query("SELECT [" & col & "] FROM [נתוני עבודה] WHERE [מס ניתוב]='" & nituv & "'").Rows(0)(0).ToString()
+    End Function
 
     ''' <summary>Reads the program's database.</summary>
     Public Function Query(ByVal sql As String) As DataTable

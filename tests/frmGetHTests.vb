@@ -19,10 +19,7 @@ Public Class frmGetHTests
     ''' <summary>A receipt dated d, each line {routing, part, qty} picked in frmGetHorderByNituv, saved.</summary>
     Private Sub Receive(ByVal d As Date, ByVal ParamArray lines()() As String)
         Dim f = OpenFromToolbar(Of frmGetH)("geth")
-        OnDialog(Of frmCalendar)(Sub(c)
-                                     c.MonthCalendar1.SetDate(d)
-                                     c.cmdOk.PerformClick()
-                                 End Sub)
+        OnCalendar(d)
         f.cmdCalendar.PerformClick()
         For Each l In lines
             f.NituvNum.Text = l(0)
@@ -40,10 +37,6 @@ Public Class frmGetHTests
         f.cmdOk.PerformClick()
         Assert.False(Messages.Any(Function(m) m.StartsWith("התקלה")), String.Join(" | ", Messages))
     End Sub
-
-    Private Function Marker(ByVal col As String, ByVal nituv As String) As String
-        Return Query("select [" & col & "] from [נתוני עבודה] where [מס ניתוב]='" & nituv & "'").Rows(0)(0).ToString
-    End Function
 
     <Fact>
     Public Sub ReceiptOfTwoLinesIsSavedAndShown()
@@ -96,10 +89,7 @@ Public Class frmGetHTests
                Receive(#5/2/2024#, {"N1", "H1", "4"}, {"N2", "H2", "5"})
                Receive(#5/3/2024#, {"N1", "H1", "1"})
                Dim seeH = OpenFromToolbar(Of frmSeeH)("seeh")
-               OnDialog(Of frmCalendar)(Sub(c)
-                                            c.MonthCalendar1.SetDate(#5/2/2024#)
-                                            c.cmdOk.PerformClick()
-                                        End Sub)
+               OnCalendar(#5/2/2024#)
                seeH.cmdGetCalendar.PerformClick()
                seeH.cmdFinfGetHead.PerformClick()
                Dim head = MainForm.MdiChildren.OfType(Of FrmOrderHead)().Last()

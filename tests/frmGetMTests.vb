@@ -11,10 +11,7 @@ Public Class frmGetMTests
     ''' <summary>A receipt of one line of routing N1 on day d, entered and saved as a user would.</summary>
     Private Sub Receive(ByVal d As Date, ByVal qty As String, ByVal lot As String)
         Dim f = OpenFromToolbar(Of frmGetM)("getm")
-        OnDialog(Of frmCalendar)(Sub(c)
-                                     c.MonthCalendar1.SetDate(d)
-                                     c.DialogResult = DialogResult.OK
-                                 End Sub)
+        OnCalendar(d)
         f.cmdCalendar.PerformClick()
         f.NituvNum.Text = "N1"
         OnDialog(Of frmGetMorderByNituv)(Sub(p)

@@ -13,10 +13,7 @@ Public Class frmOrderHTests
 
     Private Function NewOrder() As frmOrderH
         Dim f = OpenFromToolbar(Of frmOrderH)("orderh")
-        OnDialog(Of frmCalendar)(Sub(c)
-                                     c.MonthCalendar1.SetDate(New Date(2024, 3, 5))
-                                     c.DialogResult = DialogResult.OK
-                                 End Sub)
+        OnCalendar(New Date(2024, 3, 5))
         f.cmdCalendar.PerformClick()
         Return f
     End Function

@@ -11,10 +11,7 @@ Public Class frmOrderMTests
 
     Private Function NewOrder() As frmOrderM
         Dim f = OpenFromToolbar(Of frmOrderM)("orderm")
-        OnDialog(Of frmCalendar)(Sub(c)
-                                     c.MonthCalendar1.SetDate(New Date(2024, 3, 5))
-                                     c.DialogResult = DialogResult.OK
-                                 End Sub)
+        OnCalendar(New Date(2024, 3, 5))
         f.cmdCalendar.PerformClick()
         Return f
     End Function

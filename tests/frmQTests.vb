@@ -80,19 +80,13 @@ Public Class frmQTests
                Dim q = OpenQ()
                Ask(q, q.q_qa, "45")
                q.q_qa.PerformClick()
-               OnDialog(Of frmCalendar)(Sub(c)
-                                            c.MonthCalendar1.SetDate(Date.Today.AddDays(-3))
-                                            c.cmdOk.PerformClick()
-                                        End Sub)
+               OnCalendar(Date.Today.AddDays(-3))
                q.cmdqCalendar.PerformClick()
                q.qNituvNum.Text = "N100"
                q.qNum.Text = "46"
                q.cmdqOk.PerformClick()
                Dim s = OpenFromToolbar(Of frmSeeQ)("seeq")
-               OnDialog(Of frmCalendar)(Sub(c)
-                                            c.MonthCalendar1.SetDate(Date.Today)
-                                            c.cmdOk.PerformClick()
-                                        End Sub)
+               OnCalendar(Date.Today)
                s.rec_date.Checked = True
                s.cmdFilterFind.PerformClick()
                Dim d = MainForm.MdiChildren.OfType(Of FrmSeeQDet)().Last()
