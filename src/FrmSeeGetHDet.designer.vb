@@ -309,7 +309,7 @@ Partial Class FrmSeeGetHDet
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
-        Me.Text = "פירוט שורות - קבלת חומר"
+        Me.Text = "פירוט שורות - קבלת קשיחים"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.BindingNavigator1.ResumeLayout(False)

@@ -458,8 +458,9 @@ GoNxt:
                 avNum = ds.Tables(0).Rows(0).Item("av").ToString
                 ds.Dispose()
                 da.Dispose()
-                str = "SELECT * from " & tbl & " where av='" & Replace(avNum, "'", "''") & "' AND orderNum='" & Replace(orderNum, "'", "''") & "' AND son<>'" & Replace(son, "'", "''") & "'"
+                str = "SELECT * from " & tbl & " where av='" & Replace(avNum, "'", "''") & "' AND orderNum='" & Replace(orderNum, "'", "''") & "' AND son<>?"
                 Dim da1 As New OleDb.OleDbDataAdapter(str, cnString)
+                da1.SelectCommand.Parameters.AddWithValue("son", son)
                 Dim ds1 As New DataSet
                 da1.Fill(ds1)
                 ' Only when no other son's row is left for this av and orderNum is the work record
@@ -516,11 +517,12 @@ GoNxt:
                     strObtanoSpkH = starStr & orderNum
                 Else
                     ' An entry is removed first as ",*orderNum" (a middle or last entry), then as
-                    ' "*orderNum" (the first entry). Each is a plain substring match of the first
-                    ' occurrence, not a whole-entry match. Example: "*12,*34" with orderNum 34 and
-                    ' starStr "#" becomes "*12", then "*12,#34".
+                    ' "*orderNum" (the first entry, with the comma that followed it). Each is a plain
+                    ' substring match of the first occurrence, not a whole-entry match. Example:
+                    ' "*12,*34" with orderNum 12 and starStr "" becomes "*34", then "*34,12".
                     strObtanoSpkH = ReplaceFirst(strObtanoSpkH, ",*" & orderNum, "")
                     strObtanoSpkH = ReplaceFirst(strObtanoSpkH, "*" & orderNum, "")
+                    If strObtanoSpkH.StartsWith(",") Then strObtanoSpkH = strObtanoSpkH.Substring(1)
 
                     If strObtanoSpkH <> "" Then
                         strObtanoSpkH = strObtanoSpkH & ","

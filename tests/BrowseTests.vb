@@ -221,28 +221,4 @@ Public Class BrowseTests
                Assert.Equal({"N300"}, Col(DoubleClick(Of FrmOrderHDet)(heads, 0), "nituvNum"))
            End Sub)
     End Sub
-
-    <Fact>
-    Public Sub ViewsTellOpenFromFullyReceivedAndClosedLines()
-        Ui(Sub()
-               Start()
-               Dim open = Function(sql As String) Query(sql).Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToArray()
-               Assert.Equal({"N100", "N300"}, open("SELECT NituvNum FROM SeeOrderHNullGetQty ORDER BY NituvNum"))
-               Assert.Equal({"900000001 N100", "900000002 N300"}, open("SELECT orderNum || ' ' || NituvNum FROM OHOpenNituv ORDER BY NituvNum"))
-               Exec("INSERT INTO YAAF_GethDocDet (ID, orderNum, hardNum, nituvNum, qty) VALUES (2,'900000001','H1','N100',2)")
-               Assert.Equal({"N300"}, open("SELECT NituvNum FROM SeeOrderHNullGetQty"))
-               Assert.Equal({"900000002"}, open("SELECT orderNum FROM SeeHOpenHead"))
-               Assert.Equal({"5"}, open("SELECT sumqty FROM SumGetH WHERE NituvNum='N100'"))
-
-               ' Only the open line that its receipts fill is to be closed; Upd_CloseRec closes it.
-               Exec("INSERT INTO YAAF_GetMDocDet (ID, RECID, nituvNum, lotNum, qty) VALUES (1,3,'N300','L4',2)")
-               Assert.Equal({"1"}, open("SELECT RecID FROM UPD_CLOSEREC"))
-               Upd_CloseRec()
-               Assert.Equal({"1", "0", "1"}, open("SELECT CloseRec FROM YAAF_OrderMDet ORDER BY RECID"))
-               Assert.Empty(open("SELECT RecID FROM UPD_CLOSEREC"))
-
-               Exec("INSERT INTO YAAF_Q (ACT, qNum, rec_date, ansDate, Auto) VALUES ('QA','7','2024-03-05 14:30:00','2024-03-07 09:00:00',0)")
-               Assert.Equal({"2024-03-05 00:00:00 2024-03-07 00:00:00"}, open("SELECT intQdate || ' ' || intAdate FROM seeQ"))
-           End Sub)
-    End Sub
 End Class

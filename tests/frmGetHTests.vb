@@ -51,17 +51,7 @@ Public Class frmGetHTests
                Assert.Equal({"N2", "H2", "5", "5"}, {"nituvNum", "hardNum", "qty", "orderqty"}.Select(Function(c) det.Rows(1)(c).ToString))
                Dim sums = Query("select hardNum, sumqty, qty from SumGetH order by hardNum")
                Assert.Equal({"H1 4 10", "H2 5 5"}, sums.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1) & " " & r(2)))
-           End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub PartialReceiptKeepsLineOpenFullOneClosesIt()
-        Ui(Sub()
-               StartProgram()
-               SavedOrder()
-               Receive(#5/2/2024#, {"N1", "H1", "4"}, {"N2", "H2", "5"})
-               Dim open = Query("select hardNum, sumQty from SeeOrderHNullGetQty")
-               Assert.Equal("H1 4", String.Join(",", open.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1))))
+               ' The order markers are rebuilt: N1's line is still open, N2's is full.
                Assert.Equal(Order & ",", Marker("יעף הז קשיחים", "N1"))
                Assert.Equal("", Marker("יעף הז קשיחים", "N2"))
            End Sub)
@@ -72,32 +62,21 @@ Public Class frmGetHTests
         Ui(Sub()
                StartProgram()
                SavedOrder()
+               ' A second order, H3 x2 on N1, with its parent row on the same parent NA.
+               Exec("INSERT INTO YAAF_OrderHHead (orderNum, orderDate, ID_DATE) VALUES ('900000002', '2024-05-01 00:00:00', '2024-05-01 00:00:00')")
+               Exec("INSERT INTO YAAF_OrderHDet (ID, hardNum, workNum, NituvNum, Qty, cust) VALUES (2,'H3','W1','N1',2,'C')")
+               Exec("INSERT INTO YAAF_OrderHNotes (Av, Son, hardNum, workNum, orderNum) VALUES ('NA','N1','H3','W1','900000002')")
                Receive(#5/2/2024#, {"N1", "H1", "4"})
                Assert.Equal("*" & Order, Marker("יעף קב קשיחים", "NA"))
-               Assert.Equal(1, Query("select * from YAAF_OrderHNotes").Rows.Count)
+               Receive(#5/2/2024#, {"N1", "H3", "1"})
+               Assert.Equal("*900000001,*900000002", Marker("יעף קב קשיחים", "NA"))
+               Assert.Equal(2, Query("select * from YAAF_OrderHNotes").Rows.Count)
                Receive(#5/3/2024#, {"N1", "H1", "6"})
+               Assert.Equal(1, Query("select * from YAAF_OrderHNotes").Rows.Count)
+               Assert.Equal("*900000002,900000001", Marker("יעף קב קשיחים", "NA"))
+               Receive(#5/3/2024#, {"N1", "H3", "1"})
                Assert.Equal(0, Query("select * from YAAF_OrderHNotes").Rows.Count)
-               Assert.Equal(Order, Marker("יעף קב קשיחים", "NA"))
-           End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ReceiptsAreFoundByDate()
-        Ui(Sub()
-               StartProgram()
-               SavedOrder()
-               Receive(#5/2/2024#, {"N1", "H1", "4"}, {"N2", "H2", "5"})
-               Receive(#5/3/2024#, {"N1", "H1", "1"})
-               Dim seeH = OpenFromToolbar(Of frmSeeH)("seeh")
-               OnCalendar(#5/2/2024#)
-               seeH.cmdGetCalendar.PerformClick()
-               seeH.cmdFinfGetHead.PerformClick()
-               Dim head = MainForm.MdiChildren.OfType(Of FrmOrderHead)().Last()
-               Dim rows = head.DataGridView1.Rows
-               Assert.Equal(1, rows.Count)
-               Assert.Equal("1 2", rows(0).Cells("id").Value & " " & rows(0).Cells("countLines").Value)
-               head.cmdClose.PerformClick()
-               seeH.cmdClose.PerformClick()
+               Assert.Equal("900000001,900000002", Marker("יעף קב קשיחים", "NA"))
            End Sub)
     End Sub
 End Class

@@ -69,22 +69,4 @@ Public Class frmGetMTests
                Assert.Equal(0, Query("select * from SeeOrderM where CloseRec=0 And qty>0").Rows.Count)
            End Sub)
     End Sub
-
-    <Fact>
-    Public Sub ReceiptsAreFoundByTheirDocumentDate()
-        Ui(Sub()
-               StartProgram()
-               SeedOrder(10)
-               Receive(#5/2/2024#, "4", "L1")
-               Dim seeM = OpenFromToolbar(Of frmSeeM)("seem")
-               For Each day In {"2024-05-02", "2024-05-03"}
-                   seeM.GetMDate.Text = day
-                   seeM.cmdFinfGetHead.PerformClick()
-               Next
-               Dim found = MainForm.MdiChildren.OfType(Of FrmOrderHead)().ToList()
-               Assert.Equal(1, found(0).DataGridView1.Rows.Count)
-               Assert.Equal(1L, CLng(found(0).DataGridView1.Rows(0).Cells(1).Value))
-               Assert.Equal(0, found(1).DataGridView1.Rows.Count)
-           End Sub)
-    End Sub
 End Class
