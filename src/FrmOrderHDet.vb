@@ -77,6 +77,7 @@ Friend Class FrmOrderHDet
     End Function
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         Dim frm As TabPage
         ' Cleared before the dialog so that closing it without a choice leaves y_n empty and
         ' nothing opens.

@@ -73,13 +73,14 @@ Friend Class FrmSeeGetHDet
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         ' Clear y_n first so a choice left over from an earlier dialog is not acted on.
         y_n = ""
         Dim objForm As New frmOrderSeeQ
         Dim tabPages As TabPage
-        objForm.nituvnum.Text = DataGridView1.CurrentRow.Cells("nituvNum").Value
-        objForm.worknum.Text = DataGridView1.CurrentRow.Cells("workNum").Value
-        objForm.ordernum.Text = DataGridView1.CurrentRow.Cells("orderNum").Value
+        objForm.nituvnum.Text = DataGridView1.CurrentRow.Cells("nituvNum").Value & ""
+        objForm.worknum.Text = DataGridView1.CurrentRow.Cells("workNum").Value & ""
+        objForm.ordernum.Text = DataGridView1.CurrentRow.Cells("orderNum").Value & ""
         objForm.ShowDialog()
 
         ' The dialog reports the user's choice through y_n. An empty value means nothing was

@@ -54,13 +54,14 @@ Friend Class FrmSeeGetMDet
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         ' y_n is cleared before the dialog opens, so a value left from an earlier choice is not
         ' acted on; empty after the dialog means nothing was chosen.
         y_n = ""
         Dim frm As New frmOrderSeeQ()
-        frm.nituvnum.Text = DataGridView1.CurrentRow.Cells.Item("NituvNum").Value
-        frm.worknum.Text = DataGridView1.CurrentRow.Cells.Item("workNum").Value
-        frm.ordernum.Text = DataGridView1.CurrentRow.Cells.Item("orderNum").Value
+        frm.nituvnum.Text = DataGridView1.CurrentRow.Cells.Item("NituvNum").Value & ""
+        frm.worknum.Text = DataGridView1.CurrentRow.Cells.Item("workNum").Value & ""
+        frm.ordernum.Text = DataGridView1.CurrentRow.Cells.Item("orderNum").Value & ""
         frm.ShowDialog()
         Dim frm1 As TabPage
         If y_n = "" Then Exit Sub

@@ -51,6 +51,7 @@ Friend Class FrmSeeQDet
         Close()
     End Sub
     Private Sub DataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         Dim q As New frmSeeOneQ
         q.databind(CLng(DataGridView1.CurrentRow.Cells("ID").Value))
         q.Text = DataGridView1.CurrentRow.Cells("act").Value & " " & DataGridView1.CurrentRow.Cells("qNum").Value

@@ -56,6 +56,7 @@ Friend Class FrmSumGetHDet
         Me.Close()
     End Sub
     Private Sub DataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         Dim tp As TabPage
         ' Single quotes in the routing number are doubled so the value stays inside the SQL string
         ' literal.

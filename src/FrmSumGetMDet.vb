@@ -61,6 +61,7 @@ Partial Friend Class FrmSumGetMDet
     End Sub
 
     Private Sub DataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         Dim tp As TabPage
         ' Quotes in the routing number are doubled so the value stays inside the SQL literal. The
         ' new page gets this page's parent tab, so closing it returns there.

@@ -326,6 +326,7 @@ GoNxt:
             oSheet.Range("A" & j + 4).Select()
 
             oBook.SaveAs(str)
+            System.Threading.Thread.CurrentThread.CurrentCulture = ci
         Catch ex As Exception
             CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
         End Try
@@ -393,6 +394,7 @@ GoNxt:
             oBook.SaveAs(fName)
             oBook.Close()
             oExcel.Quit()
+            System.Threading.Thread.CurrentThread.CurrentCulture = ci
         Catch ex As Exception
 
             CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
@@ -429,6 +431,7 @@ GoNxt:
             Next
             FileClose(1)
         Catch ex As Exception
+            FileClose(1)
 
             CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
         End Try
@@ -516,13 +519,11 @@ GoNxt:
                 If strObtanoSpkH = "" Then
                     strObtanoSpkH = starStr & orderNum
                 Else
-                    ' An entry is removed first as ",*orderNum" (a middle or last entry), then as
-                    ' "*orderNum" (the first entry, with the comma that followed it). Each is a plain
-                    ' substring match of the first occurrence, not a whole-entry match. Example:
-                    ' "*12,*34" with orderNum 12 and starStr "" becomes "*34", then "*34,12".
-                    strObtanoSpkH = ReplaceFirst(strObtanoSpkH, ",*" & orderNum, "")
-                    strObtanoSpkH = ReplaceFirst(strObtanoSpkH, "*" & orderNum, "")
-                    If strObtanoSpkH.StartsWith(",") Then strObtanoSpkH = strObtanoSpkH.Substring(1)
+                    ' The first whole entry "*orderNum" is removed: with the marker between commas
+                    ' it matches as ",*orderNum," wherever it stands, and never a longer order
+                    ' number that begins with orderNum. Example: "*12,*123" with orderNum 12 and
+                    ' starStr "" becomes "*123", then "*123,12".
+                    strObtanoSpkH = ReplaceFirst("," & strObtanoSpkH & ",", ",*" & orderNum & ",", ",").Trim(","c)
 
                     If strObtanoSpkH <> "" Then
                         strObtanoSpkH = strObtanoSpkH & ","
@@ -669,6 +670,7 @@ GoNxt:
                 If ds.Tables(0).Rows.Count = 0 Then
                     ds.Dispose()
                     da.Dispose()
+                    conn.Close()
                     Exit Sub
                 End If
                 Dim i As Long
@@ -712,6 +714,7 @@ GoNxt:
                 If ds.Tables(0).Rows.Count = 0 Then
                     ds.Dispose()
                     da.Dispose()
+                    conn.Close()
                     Exit Sub
                 End If
                 Dim i As Long

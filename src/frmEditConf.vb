@@ -14,8 +14,7 @@ Friend Class frmEditConf
     End Sub
 
     Private Sub cmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
-        ' Any failure in the file write or the database update is skipped silently, and the form
-        ' still closes.
+        ' A failure in the file write or the database update is shown, and the form stays open.
         On Error Resume Next
         ' OpenMode.Output rewrites the whole file. The two blank lines come first, so the document
         ' and spreadsheet folders are always the third and fourth lines.
@@ -31,6 +30,7 @@ Friend Class frmEditConf
         PrintLine(1, docpath)
         PrintLine(1, XlsPath)
         FileClose(1)
+        If Err.Number <> 0 Then CMsgBox("התקלה הבאה אירעה" & vbCrLf & Err.Description) : Exit Sub
         ' An empty password selects Windows authentication, and the user name is then left out of
         ' the connection string.
         If Pwd = "" Then
@@ -43,8 +43,7 @@ Friend Class frmEditConf
         Dim s As String = "UPDATE Configurations " & _
                         "SET Uid='" + Replace(Uid, "'", "''") + "', Pwd='" + Replace(Pwd, "'", "''") + "', dbSqlName='" + Replace(dbSqlName, "'", "''") + "', ServerName='" + Replace(ServerName, "'", "''") + "'"
 
-        ExecuteData(s, "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\" & "obtano.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Persist Security Info=False")
-        Me.Close()
+        If ExecuteData(s, "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\" & "obtano.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Persist Security Info=False") Then Me.Close()
     End Sub
 
     Private Sub frmEditConf_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -67,12 +66,10 @@ Friend Class frmEditConf
                     FolderBrowserDialog1.SelectedPath = "c:\"
                 End If
             Else
-                FolderBrowserDialog1.SelectedPath = 5
+                FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
             End If
-            ' The dialog result is not checked, so Cancel writes back the starting folder, or c:\
-            ' when the old folder no longer exists.
-            FolderBrowserDialog1.ShowDialog()
-            Me.txtdocpath.Text = FolderBrowserDialog1.SelectedPath.ToString()
+            ' Cancel leaves the box as it was.
+            If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then Me.txtdocpath.Text = FolderBrowserDialog1.SelectedPath.ToString()
 
         Catch ex As Exception
             MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRtlReading + MsgBoxStyle.MsgBoxRight, "שים לב")
@@ -89,10 +86,9 @@ Friend Class frmEditConf
                     FolderBrowserDialog1.SelectedPath = "c:\"
                 End If
             Else
-                FolderBrowserDialog1.SelectedPath = 5
+                FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
             End If
-            FolderBrowserDialog1.ShowDialog()
-            Me.txtXlsPath.Text = FolderBrowserDialog1.SelectedPath.ToString()
+            If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then Me.txtXlsPath.Text = FolderBrowserDialog1.SelectedPath.ToString()
 
         Catch ex As Exception
             MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRtlReading + MsgBoxStyle.MsgBoxRight, "שים לב")

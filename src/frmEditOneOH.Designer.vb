@@ -191,7 +191,7 @@ Partial Class frmEditOneOH
         'cmqOk
         '
         Me.cmqOk.BackColor = System.Drawing.SystemColors.Control
-        Me.cmqOk.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmqOk.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmqOk.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.cmqOk.Image = CType(resources.GetObject("cmqOk.Image"), System.Drawing.Image)
         Me.cmqOk.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -68,7 +68,7 @@ Public Class frmEditOneOH
 
 #Region " cmqOk_Click "
     Private Sub cmqOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmqOk.Click
-        ' Both fields are required; an empty one leaves the row unchanged.
+        ' Both fields are required; an empty one leaves the row unchanged and the dialog open.
         If HardNum.Text = "" Then
             CMsgBox("חסר נתון")
             HardNum.Focus()
@@ -88,7 +88,8 @@ Public Class frmEditOneOH
         slq = "UPDATE YAAF_OrderHDet set HardNum='" & Replace(HardNum.Text, "'", "''") & "', Qty=" & Val(Qty.Text) & _
             " WHERE YAAF_OrderHDet.OHLineID=" & OHLineID
 
-        ExecuteDataLog(slq, "")
+        ' The dialog closes once the row is saved; a failed save leaves it open.
+        If ExecuteDataLog(slq, "") Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 #End Region
 

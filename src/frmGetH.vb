@@ -23,7 +23,8 @@ Public Class frmGetH
     End Sub
 
     ''' <summary>
-    ''' Any rows in the list count as unsaved. Cancel keeps the form open.
+    ''' Any rows in the list count as unsaved. Cancel, or a save that did not go through, keeps the
+    ''' form open.
     ''' </summary>
     Private Sub frmGetH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
@@ -33,7 +34,7 @@ Public Class frmGetH
                 e.Cancel = True
             ElseIf Question = MsgBoxResult.Yes Then
                 cmdOk_Click(Me, e)
-                tabPagDispose()
+                If GetList.Items.Count > 0 Then e.Cancel = True Else tabPagDispose()
             Else
                 tabPagDispose()
             End If
@@ -143,6 +144,7 @@ Public Class frmGetH
         If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & Chr(13) & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
             Exit Sub
         End If
+        Dim headSaved As Boolean = False
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim dbConnection As New OleDb.OleDbConnection(cnString)
@@ -157,8 +159,9 @@ Public Class frmGetH
             newRow("ID_DATE") = Format(Today, "yyyy-MM-dd")
             myDataSet.Tables("YAAF_GethDocHead").Rows.Add(newRow)
             adp.Update(myDataSet, "YAAF_GethDocHead")
+            headSaved = True
             adp.Fill(myDataSet, "YAAF_GethDocHead")
-            Dim NextID As Long = myDataSet.Tables(0).Rows(myDataSet.Tables(0).Rows.Count - 1).Item("ID")
+            Dim NextID As Long = New OleDb.OleDbCommand("SELECT @@IDENTITY", dbConnection).ExecuteScalar()
 
             Dim myCmd As New OleDb.OleDbCommand("INSERT INTO YAAF_GethDocDet (ID, nituvNum, hardNum, qty, orderNum, RecNote) VALUES (?, ?, ?, ?, ?, ?)", dbConnection)
             For i As Integer = 0 To GetList.Items.Count - 1
@@ -181,6 +184,8 @@ Public Class frmGetH
             GetList.Items.Clear()
             Me.Close()
         Catch ex As Exception
+            ' Once the head is saved the list is cleared, so that the document is not saved twice.
+            If headSaved Then GetList.Items.Clear()
             Me.Cursor = Cursors.Default
             CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
         End Try

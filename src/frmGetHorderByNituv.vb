@@ -59,6 +59,7 @@ Friend Class frmGetHorderByNituv
         End Try
     End Sub
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         Try
             y_n = "yes"
             getdet(0) = DataGridView1.CurrentRow.Cells("orderNum").Value

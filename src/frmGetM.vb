@@ -25,7 +25,8 @@ Public Class frmGetM
     End Sub
 
     ''' <summary>
-    ''' Any rows in the list count as unsaved. Cancel keeps the form open.
+    ''' Any rows in the list count as unsaved. Cancel, or a save that did not go through, keeps the
+    ''' form open.
     ''' </summary>
     Private Sub frmGetM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
@@ -35,7 +36,7 @@ Public Class frmGetM
                 e.Cancel = True
             ElseIf Question = MsgBoxResult.Yes Then
                 cmdOk_Click(Me, e)
-                tabPagDispose()
+                If GetList.Items.Count > 0 Then e.Cancel = True Else tabPagDispose()
             Else
                 tabPagDispose()
             End If
@@ -222,6 +223,7 @@ Public Class frmGetM
         If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & Chr(13) & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
             Exit Sub
         End If
+        Dim headSaved As Boolean = False
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim dbConnection As New OleDb.OleDbConnection(cnString)
@@ -235,9 +237,10 @@ Public Class frmGetM
             newRow("ID_DATE") = Format(Today, "yyyy-MM-dd")
             myDataSet.Tables("YAAF_GetMDocHead").Rows.Add(newRow)
             adp.Update(myDataSet, "YAAF_GetMDocHead")
+            headSaved = True
             adp.Fill(myDataSet, "YAAF_GetMDocHead")
-            ' The lines are keyed by the head ID, read from the last row of the refilled table.
-            Dim NextID As Long = myDataSet.Tables(0).Rows(myDataSet.Tables(0).Rows.Count - 1).Item("ID")
+            ' The lines are keyed by the head ID that this connection's insert was given.
+            Dim NextID As Long = New OleDb.OleDbCommand("SELECT @@IDENTITY", dbConnection).ExecuteScalar()
 
             Dim myCmd As New OleDb.OleDbCommand("INSERT INTO YAAF_GetMDocDet (ID, RECID, nituvNum, lotNum, qty, RecNote) VALUES (?, ?, ?, ?, ?, ?)", dbConnection)
             For i As Integer = 0 To GetList.Items.Count - 1
@@ -260,6 +263,8 @@ Public Class frmGetM
             Upd_CloseRec()
             Me.Close()
         Catch ex As Exception
+            ' Once the head is saved the list is cleared, so that the document is not saved twice.
+            If headSaved Then GetList.Items.Clear()
             Me.Cursor = Cursors.Default
             CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
         End Try

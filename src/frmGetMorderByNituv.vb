@@ -66,6 +66,7 @@ Friend Class frmGetMorderByNituv
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         Try
             y_n = "yes"
             getdet(0) = CStr(DataGridView1.CurrentRow.Cells("nituvNumCol").Value)

@@ -31,8 +31,8 @@ Public Class frmOrderH
     End Sub
 
     ''' <summary>
-    ''' Any rows in the list count as unsaved. Cancel keeps the form open. Every path that lets it
-    ''' close disposes the tab page.
+    ''' Any rows in the list count as unsaved. Cancel, or a save that did not go through, keeps the
+    ''' form open. Every path that lets it close disposes the tab page.
     ''' </summary>
     Private Sub frmOrderM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
@@ -42,7 +42,7 @@ Public Class frmOrderH
                 e.Cancel = True
             ElseIf Question = MsgBoxResult.Yes Then
                 cmdOk_Click(Me, e)
-                tabPagDispose()
+                If OrderList.Items.Count > 0 Then e.Cancel = True Else tabPagDispose()
             Else
                 tabPagDispose()
             End If
@@ -120,13 +120,15 @@ Public Class frmOrderH
                 ' The order number is "9" plus the next ID padded to 8 digits. A max ID of 41
                 ' gives "900000042", and an empty table gives "900000001".
                 orderNum.Text = "9" & nextID.PadLeft(8, "0")
+                Dim ownXlsName As String = xlsName
                 xlsName = My.Application.Info.DirectoryPath & "\gb\H" & orderNum.Text & ".xls"
                 ' An existing export with the same name is renamed with a ddMMyyhhmmss suffix, so
-                ' the new order starts a fresh file and the old one is kept.
-                If System.IO.File.Exists(xlsName) Then
+                ' the new order starts a fresh file and the old one is kept. This order's own
+                ' file, when the number is fixed again at save time, stays as it is.
+                If System.IO.File.Exists(xlsName) And xlsName <> ownXlsName Then
                     System.IO.File.Move(xlsName, My.Application.Info.DirectoryPath & "\gb\H" & orderNum.Text & Format(Now, "ddMMyyhhmmss") & ".xls")
                 End If
-                If System.IO.File.Exists(Replace(xlsName, ".xls", ".txt")) Then
+                If System.IO.File.Exists(Replace(xlsName, ".xls", ".txt")) And xlsName <> ownXlsName Then
                     System.IO.File.Move(Replace(xlsName, ".xls", ".txt"), My.Application.Info.DirectoryPath & "\gb\H" & orderNum.Text & Format(Now, "ddMMyyhhmmss") & ".txt")
                 End If
                 lbloNum.Visible = True
@@ -473,6 +475,7 @@ Public Class frmOrderH
             MyConnection = New OleDb.OleDbConnection(cnString)
             MyConnection.Open()
             Dim myCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand("", MyConnection)
+            Dim headSaved As Boolean = False
             Try
                 Me.Cursor = Cursors.WaitCursor
                 Dim NextID As Long
@@ -501,6 +504,9 @@ Public Class frmOrderH
                 newRow("ID_DATE") = Format(Today, "yyyy-MM-dd")
                 myDataSet.Tables("YAAF_OrderHHead").Rows.Add(newRow)
                 adp.Update(myDataSet, "YAAF_OrderHHead")
+                headSaved = True
+                ' Detail rows are keyed by the header ID that this connection's insert was given.
+                NextID = New OleDb.OleDbCommand("SELECT @@IDENTITY", dbConnection).ExecuteScalar()
                 adp.Fill(myDataSet, "YAAF_OrderHHead")
                 dbConnection.Close()
 
@@ -513,10 +519,6 @@ Public Class frmOrderH
                 myCmd1.ExecuteNonQuery()
                 MyConnection1.Close()
                 addToLog("read after upd: success!!")
-
-                ' Detail rows are keyed by the header ID, read from the last row of the table
-                ' refilled after the insert.
-                NextID = myDataSet.Tables(0).Rows(myDataSet.Tables(0).Rows.Count - 1).Item("ID").ToString()
 
                 For i As Integer = 0 To OrderList.Items.Count - 1
                     ' Parent rows become note records. rec_note reads "{HARD=<part> FOR
@@ -556,6 +558,7 @@ Public Class frmOrderH
                         '''''''''''''''''''''
                     End If
                 Next
+                MyConnection.Close()
                 Me.Cursor = Cursors.Default
                 MyFlashBox("הנתונים נשמרו", 1000)
                 ' The list is cleared before Close so FormClosing sees no rows and does not ask to
@@ -564,8 +567,10 @@ Public Class frmOrderH
                 UpdObtanoOrderH()
                 Me.Close()
             Catch ex As Exception
-                ' The list is not cleared on this path, so the closing prompt still offers to
-                ' save.
+                ' Once the header is saved the list is cleared, so that the closing prompt does not
+                ' offer to save the order a second time; before that it still offers to save.
+                MyConnection.Close()
+                If headSaved Then OrderList.Items.Clear()
                 Me.Close()
                 Me.Cursor = Cursors.Default
                 CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
@@ -610,10 +615,14 @@ Public Class frmOrderH
         Dim lineform As New FrmDocLine
         lineform.ShowDialog()
         If y_n = "Del" Then
+            ' The totals are recomputed for the deleted row's part number, which sumWork reads
+            ' from hardNum; the text typed there is put back after.
+            Dim typedPart As String = hardNum.Text
+            hardNum.Text = OrderList.FocusedItem.Text
             OrderList.FocusedItem.Remove()
             OList_FocusedItem_Index = -1
-            ' The totals are recomputed for the part number now in hardNum.
             sumWork()
+            hardNum.Text = typedPart
         ElseIf y_n = "EditQty" Then
             OList_FocusedItem_Index = OrderList.FocusedItem.Index
             hardNum.Text = OrderList.FocusedItem.SubItems(0).Text

@@ -51,6 +51,7 @@ Friend Class FrmOrderHead
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
 
         Dim str As String
         Dim tabpage1 As TabPage

@@ -26,8 +26,8 @@ Public Class frmOrderM
     End Sub
 
     ''' <summary>
-    ''' Any rows in the list count as unsaved. Cancel keeps the form open. Every path that lets it
-    ''' close disposes the tab page.
+    ''' Any rows in the list count as unsaved. Cancel, or a save that did not go through, keeps the
+    ''' form open. Every path that lets it close disposes the tab page.
     ''' </summary>
     Private Sub frmOrderM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
@@ -37,7 +37,7 @@ Public Class frmOrderM
                 e.Cancel = True
             ElseIf Question = MsgBoxResult.Yes Then
                 cmdOk_Click(Me, e)
-                tabPagDispose()
+                If OrderList.Items.Count > 0 Then e.Cancel = True Else tabPagDispose()
             Else
                 tabPagDispose()
             End If
@@ -339,6 +339,7 @@ Public Class frmOrderM
             Dim MyConnection As New OleDb.OleDbConnection(cnString)
             MyConnection.Open()
             Dim myCmd As New OleDb.OleDbCommand("", MyConnection)
+            Dim headSaved As Boolean = False
             Try
                 Me.Cursor = Cursors.WaitCursor
                 ' The order number follows the current max ID at save time.
@@ -357,6 +358,9 @@ Public Class frmOrderM
                 newRow("ID_DATE") = Format(Today, "yyyy-MM-dd")
                 myDataSet.Tables("YAAF_OrderMHead").Rows.Add(newRow)
                 adp.Update(myDataSet, "YAAF_OrderMHead")
+                headSaved = True
+                ' The lines are keyed by the head ID that this connection's insert was given.
+                Dim NextID As Long = New OleDb.OleDbCommand("SELECT @@IDENTITY", dbConnection).ExecuteScalar()
                 adp.Fill(myDataSet, "YAAF_OrderMHead")
                 dbConnection.Close()
                 addToLog("upd: done.")
@@ -367,9 +371,6 @@ Public Class frmOrderM
                 myCmd1.ExecuteNonQuery()
                 MyConnection1.Close()
                 addToLog("read after upd: success!!")
-
-                ' The lines are keyed by the head ID, read from the last row of the refilled table.
-                Dim NextID As Long = myDataSet.Tables(0).Rows(myDataSet.Tables(0).Rows.Count - 1).Item("ID")
 
                 myCmd.CommandText = "INSERT INTO YAAF_OrderMDet (ID, Mcode, sugName, sugName1, sugName2, sugDet, workNum, itemNum, NituvNum, av, qty, cust, CustOrder, spk, line, DetNote, CloseRec) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 0)"
                 For i As Integer = 0 To OrderList.Items.Count - 1
@@ -400,8 +401,10 @@ Public Class frmOrderM
                 OrderList.Items.Clear()
                 Me.Close()
             Catch ex As Exception
-                ' The list is kept, so the closing prompt still offers to save.
+                ' Once the head is saved the list is cleared, so that the closing prompt does not
+                ' offer to save the order a second time; before that it still offers to save.
                 MyConnection.Close()
+                If headSaved Then OrderList.Items.Clear()
                 Me.Close()
                 Me.Cursor = Cursors.Default
                 CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)

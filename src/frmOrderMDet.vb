@@ -69,6 +69,7 @@ Class FrmOrderMDet
         Return Convert.ToString(value).Replace("'", "''")
     End Function
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         ' Cleared before the dialog, so an old choice is never reused and an empty value opens
         ' nothing.
         y_n = ""

@@ -180,10 +180,10 @@ Public Class frmQ
 
     Private Sub cmdqOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdqOk.Click
         If qNum.Text = "" Then CMsgBox("חסר נתון") : qNum.Focus() : Exit Sub
-        ' If a routing number was typed but Enter was not pressed, the lookup runs now. A filled
-        ' lblqNituv is the sign that the lookup succeeded.
-        If lblqNituv.Text = "" And qNituvNum.Text <> "" Then q_key13()
-        If lblqNituv.Text = "" Then
+        ' If a routing number was typed but Enter was not pressed, the lookup runs now. lblqNituv
+        ' showing the typed routing is the sign that its lookup succeeded.
+        If lblqNituv.Text <> qNituvNum.Text And qNituvNum.Text <> "" Then q_key13()
+        If lblqNituv.Text = "" Or lblqNituv.Text <> qNituvNum.Text Then
             CMsgBox("חסר נתון")
             qNituvNum.SelectAll()
             qNituvNum.Focus() : Exit Sub
@@ -218,6 +218,7 @@ Public Class frmQ
                     MyCommand.Dispose()
                     qNum.SelectAll()
                     qNum.Focus()
+                    MyConnection.Close()
                     Exit Sub
                 End If
                 Dim SqlStr As String
@@ -348,6 +349,9 @@ Public Class frmQ
                 myDataset.Dispose()
                 myAdapter.Dispose()
                 CMsgBox("לא נמצא מס ניתוב " & qNituvNum.Text & " עם כמות R/C")
+                lblqNituv.Text = ""
+                lblqcust.Text = ""
+                lblitemNum.Text = ""
                 qNituvNum.SelectAll()
                 Exit Sub
             Else

@@ -61,6 +61,7 @@ Friend Class frmSeeHOpenLines
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
         Try
             If DataGridView1.CurrentRow.Cells("sumQty").Value.ToString <> "" Then CMsgBox("לא ניתן לעדכן" & vbCrLf & "התקבלה כמות חלקית") : Exit Sub
             Dim frm As New frmEditOneOH

@@ -92,6 +92,7 @@ Friend Class frmSeeMopenLines
             Dim InputBox As New frmInputBox
             InputBox.Label1.Text = vbCrLf & "חיפוש לפי מספר הזמנה"
             InputBox.ShowDialog()
+            InputBox.Dispose()
             ' Anything but "yes" leaves the current filter and title untouched.
             If getdet(0) <> "yes" Then Exit Sub
             ' Quotes are doubled to keep the filter expression valid; this replaces any customer
@@ -112,6 +113,7 @@ Friend Class frmSeeMopenLines
             Dim InputBox As New frmInputBox
             InputBox.Label1.Text = vbCrLf & "חיפוש לפי לקוח מכיל"
             InputBox.ShowDialog()
+            InputBox.Dispose()
             If getdet(0) <> "yes" Then Exit Sub
             ' Contains match: "cust like '%abc%'" keeps any customer name holding "abc".
             Me.BindingNavigator1.BindingSource.Filter = "cust like '%" & Replace(y_n, "'", "''") & "%'"

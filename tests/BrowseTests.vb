@@ -164,6 +164,21 @@ Public Class BrowseTests
                Dim mgot = DoubleClick(Of FrmSeeGetMDet)(mlines, 1, Function(d) d.cmdGetNituv)
                Assert.Equal({"L3"}, Col(mgot, "lotNum"))
                Assert.Equal({"N200"}, Col(DoubleClick(Of FrmOrderMDet)(mgot, 0, Function(d) d.cmdSeeOrdersWork), "nituvNum"))
+
+               ' A receipt line whose order line is gone has no work or order number; it still opens the choice.
+               Exec("INSERT INTO YAAF_GetMDocHead (ID, GetDocDate) VALUES (3,'2024-03-12 00:00:00')")
+               Exec("INSERT INTO YAAF_GetMDocDet (ID, RECID, nituvNum, lotNum, qty) VALUES (3,9,'N900','L9',1)")
+               OnCalendar(New Date(2024, 3, 12))
+               m.cmdGetMCalendar.PerformClick()
+               Dim lost = DoubleClick(Of FrmSeeGetMDet)(Click(Of FrmOrderHead)(m.cmdFinfGetHead), 0)
+               Assert.Equal({"L9"}, Col(lost, "lotNum"))
+               Dim shown As String = Nothing
+               OnDialog(Of frmOrderSeeQ)(Sub(d)
+                                             shown = d.nituvnum.Text & "|" & d.worknum.Text & "|" & d.ordernum.Text
+                                             d.cmdcancel.PerformClick()
+                                         End Sub)
+               DoubleClick(Of Form)(lost, 0)
+               Assert.Equal("N900||", shown)
            End Sub)
     End Sub
 
@@ -187,16 +202,44 @@ Public Class BrowseTests
                Assert.Contains("לא ניתן לעדכן" & vbCrLf & "התקבלה כמות חלקית", Messages)
                Assert.DoesNotContain("unanswered: frmEditOneOH", Messages)
 
+               Dim results As New List(Of DialogResult)
                OnDialog(Of frmEditOneOH)(Sub(d)
                                              Assert.Equal({"900000002", "N300", "H1", "4"}, {d.orderNum.Text, d.NituvNum.Text, d.HardNum.Text, d.Qty.Text})
                                              d.HardNum.Text = "H9"
+                                             d.Qty.Text = ""
+                                             d.cmqOk.PerformClick()
+                                             results.Add(d.DialogResult)
                                              d.Qty.Text = "6"
                                              d.cmqOk.PerformClick()
+                                             results.Add(d.DialogResult)
                                          End Sub)
                DoubleClick(Of Form)(f, 1)
                Dim r = Query("SELECT hardNum, Qty FROM YAAF_OrderHDet WHERE NituvNum='N300'").Rows(0)
                Assert.Equal({"H9", "6"}, {r(0).ToString(), r(1).ToString()})
+               ' A missing field keeps the dialog open; the save closes it with OK.
+               Assert.Equal("None OK", String.Join(" ", results))
                Assert.Equal({"H1", "H9"}, Col(f, "hardNum"))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HeaderDoubleClickChoosesNoRow()
+        Ui(Sub()
+               Start()
+               Dim s = Open(Of frmSeeH)("seeh")
+               Dim heads = Click(Of FrmOrderHead)(s.cmdListOrderH)
+               Dim screens As Integer = MainForm.MdiChildren.Length
+               HeaderDoubleClick(heads.DataGridView1)
+               Assert.Equal(screens, MainForm.MdiChildren.Length)
+               ' Result screens whose query found no rows.
+               s.orderHead.Text = "999"
+               Dim lines = Click(Of FrmOrderHDet)(s.cmdFinfOrderHead)
+               Assert.Empty(Col(lines, "nituvNum"))
+               HeaderDoubleClick(lines.DataGridView1)
+               Dim m = Open(Of frmSeeM)("seem")
+               m.orderHead.Text = "999"
+               HeaderDoubleClick(Click(Of FrmOrderMDet)(m.cmdFinfOrderHead).DataGridView1)
+               Assert.Equal(screens + 3, MainForm.MdiChildren.Length)
            End Sub)
     End Sub
 

@@ -30,6 +30,18 @@ Public Class DataTests
                cnString = ""
                GeConf()
                Assert.Equal(saved, cnString)
+               ' Without the settings file the save fails: the error is shown and the screen stays open.
+               File.Delete(Path.Combine(ProgramDir, "obtano.mdb"))
+               Dim closing As Boolean = False, stayed As Boolean = False
+               OnDialog(Of frmEditConf)(Sub(f)
+                                            AddHandler f.FormClosing, Sub() closing = True
+                                            f.cmdOk.PerformClick()
+                                            stayed = Not closing
+                                            f.cmdCancel.PerformClick()
+                                        End Sub)
+               main.menuEditconf_Click(Nothing, EventArgs.Empty)
+               Assert.True(stayed)
+               Assert.Contains(Messages, Function(m) m.StartsWith("התקלה הבאה אירעה"))
            End Sub)
     End Sub
 

@@ -153,6 +153,17 @@ Public Module TestHarness
                                  End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Raises the grid's CellDoubleClick for a header cell (row -1), as Windows Forms does for a
+    ''' double-click on a column header; Mono's grid raises it for row cells alone.
+    ''' </summary>
+    Public Sub HeaderDoubleClick(ByVal g As DataGridView)
+        Dim key As Object = GetType(DataGridView).GetField("CellDoubleClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim events = DirectCast(GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(g), System.ComponentModel.EventHandlerList)
+        DirectCast(events(key), DataGridViewCellEventHandler).Invoke(g, New DataGridViewCellEventArgs(0, -1))
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Opens the main window's screen whose toolbar Tag is given, and returns it.</summary>
     Public Function OpenFromToolbar(Of T As Form)(ByVal tag As String) As T
         Dim item = MainForm.tbToolBar.Items.Cast(Of ToolStripItem)().First(Function(b) CStr(b.Tag) = tag)

@@ -23,12 +23,17 @@ Public Class frmGetHTests
         f.cmdCalendar.PerformClick()
         For Each l In lines
             f.NituvNum.Text = l(0)
+            Dim headerChose As DialogResult = DialogResult.None
             OnDialog(Of frmGetHorderByNituv)(Sub(p)
                                                  Dim g = p.DataGridView1
+                                                 ' A header cell (row -1) chooses no order line.
+                                                 HeaderDoubleClick(g)
+                                                 headerChose = p.DialogResult
                                                  g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("hardNum").Value) = l(1)).Cells("hardNum")
                                                  GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, g.CurrentCell.RowIndex)})
                                              End Sub)
             f.cmdFindLine.PerformClick()
+            Assert.Equal(DialogResult.None, headerChose)
             f.Qty.Text = l(2)
             f.RecNote.Text = "note " & l(1)
             f.cmdLineOk.PerformClick()
@@ -77,6 +82,11 @@ Public Class frmGetHTests
                Receive(#5/3/2024#, {"N1", "H3", "1"})
                Assert.Equal(0, Query("select * from YAAF_OrderHNotes").Rows.Count)
                Assert.Equal("900000001,900000002", Marker("יעף קב קשיחים", "NA"))
+               ' An entry is removed whole, never from a longer order number that begins the same.
+               Exec("UPDATE [נתוני עבודה] SET [יעף קב קשיחים]='*123,*12' WHERE [מס ניתוב]='NA'")
+               Exec("INSERT INTO YAAF_OrderHNotes (Av, Son, hardNum, workNum, orderNum) VALUES ('NA','N1','H1','W1','12')")
+               UpdateAvGETHstr("YAAF_OrderHNotes", "N1", "12", "")
+               Assert.Equal("*123,12", Marker("יעף קב קשיחים", "NA"))
            End Sub)
     End Sub
 End Class

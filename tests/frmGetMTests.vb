@@ -14,12 +14,17 @@ Public Class frmGetMTests
         OnCalendar(d)
         f.cmdCalendar.PerformClick()
         f.NituvNum.Text = "N1"
+        Dim headerChose As DialogResult = DialogResult.None
         OnDialog(Of frmGetMorderByNituv)(Sub(p)
                                              If p.DataGridView1.Rows.Count = 0 Then p.Close() : Return
+                                             ' A header cell (row -1) chooses no order line.
+                                             HeaderDoubleClick(p.DataGridView1)
+                                             headerChose = p.DialogResult
                                              p.DataGridView1.CurrentCell = p.DataGridView1.Rows(0).Cells("qty")
                                              GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p.DataGridView1, {New DataGridViewCellEventArgs(0, 0)})
                                          End Sub)
         f.cmdFindLine.PerformClick()
+        Assert.Equal(DialogResult.None, headerChose)
         f.Qty.Text = qty
         f.lotNum.Text = lot
         f.RecNote.Text = "note " & lot

@@ -92,6 +92,30 @@ Public Class frmOrderHTests
     End Sub
 
     <Fact>
+    Public Sub UnsavedOrderIsKeptAndAFailedSaveIsNotOfferedAgain()
+        Ui(Sub()
+               StartProgram()
+               WorkData()
+               Dim f = NewOrder()
+               Routing(f, "N200")
+               AddPart(f, "H1", "5")
+               ' Closing, asked to save: yes, then the save is not confirmed.
+               OnMsgBox(DialogResult.Yes)
+               OnMsgBox(DialogResult.No)
+               f.Close()
+               Application.DoEvents()
+               Assert.Contains(f, MainForm.MdiChildren)
+               Assert.Equal(1, f.OrderList.Items.Count)
+               ' The header is saved, the lines fail: the screen closes without asking to save again.
+               Exec("DROP TABLE YAAF_OrderHDet")
+               Save(f)
+               Assert.DoesNotContain(f, MainForm.MdiChildren)
+               Assert.Equal(1, Messages.Where(Function(m) m = "נתונים לא נשמרו" & vbCr & "האם לשמור?").Count())
+               Assert.Equal(1, Query("SELECT * FROM YAAF_OrderHHead").Rows.Count)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RoutingMustBeInWorkDataWithRCQuantity()
         Ui(Sub()
                StartProgram()

@@ -63,6 +63,29 @@ Public Class frmQTests
     End Sub
 
     <Fact>
+    Public Sub QuestionIsNotSavedOnARoutingLookedUpBefore()
+        Ui(Sub()
+               Dim q = OpenQ()
+               q.q_qa.PerformClick()
+               q.qNituvNum.Text = "N100"
+               q.q_key13()
+               ' Another routing, not in the work data, looked up with Enter.
+               q.qNituvNum.Text = "N999"
+               q.q_key13()
+               Assert.Equal("||", q.lblqNituv.Text & "|" & q.lblqcust.Text & "|" & q.lblitemNum.Text)
+               q.qNum.Text = "45"
+               q.cmdqOk.PerformClick()
+               ' A routing looked up, then another typed without Enter: OK looks up the one typed.
+               q.qNituvNum.Text = "N100"
+               q.q_key13()
+               q.qNituvNum.Text = "N998"
+               q.cmdqOk.PerformClick()
+               Assert.Empty(Query("SELECT * FROM YAAF_Q").Rows)
+               Assert.Contains("לא נמצא מס ניתוב N998 עם כמות R/C", Messages)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SameQuestionTwiceIsRefused()
         Ui(Sub()
                Dim q = OpenQ()
@@ -92,6 +115,13 @@ Public Class frmQTests
                Dim d = MainForm.MdiChildren.OfType(Of FrmSeeQDet)().Last()
                Assert.Equal(1, d.DataGridView1.Rows.Count)
                Assert.Equal("45", d.DataGridView1.Rows(0).Cells("qNum").Value.ToString)
+               ' A day with no questions: a double-click on the empty list's header opens nothing.
+               s.val.Text = Format(Date.Today.AddDays(-1), "yyyy-MM-dd")
+               s.cmdFilterFind.PerformClick()
+               Dim none = MainForm.MdiChildren.OfType(Of FrmSeeQDet)().Last()
+               Assert.Equal(0, none.DataGridView1.Rows.Count)
+               HeaderDoubleClick(none.DataGridView1)
+               Assert.Empty(MainForm.MdiChildren.OfType(Of frmSeeOneQ)())
            End Sub)
     End Sub
 
