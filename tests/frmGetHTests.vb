@@ -16,8 +16,8 @@ Public Class frmGetHTests
         UpdObtanoOrderH()
     End Sub
 
-    ''' <summary>A receipt dated d, each line {routing, part, qty} picked in frmGetHorderByNituv, saved.</summary>
-    Private Sub Receive(ByVal d As Date, ByVal ParamArray lines()() As String)
+    ''' <summary>A receipt dated d, each line {routing, part, qty} picked in frmGetHorderByNituv.</summary>
+    Private Function Entered(ByVal d As Date, ByVal ParamArray lines()() As String) As frmGetH
         Dim f = OpenFromToolbar(Of frmGetH)("geth")
         OnCalendar(d)
         f.cmdCalendar.PerformClick()
@@ -38,6 +38,12 @@ Public Class frmGetHTests
             f.RecNote.Text = "note " & l(1)
             f.cmdLineOk.PerformClick()
         Next
+        Return f
+    End Function
+
+    ''' <summary>The receipt entered as Entered does, saved.</summary>
+    Private Sub Receive(ByVal d As Date, ByVal ParamArray lines()() As String)
+        Dim f = Entered(d, lines)
         OnMsgBox(DialogResult.Yes)
         f.cmdOk.PerformClick()
         Assert.False(Messages.Any(Function(m) m.StartsWith("התקלה")), String.Join(" | ", Messages))
@@ -59,6 +65,27 @@ Public Class frmGetHTests
                ' The order markers are rebuilt: N1's line is still open, N2's is full.
                Assert.Equal(Order & ",", Marker("יעף הז קשיחים", "N1"))
                Assert.Equal("", Marker("יעף הז קשיחים", "N2"))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnsavedReceiptIsKeptAndAFailedSaveIsNotRepeated()
+        Ui(Sub()
+               StartProgram()
+               SavedOrder()
+               Dim f = Entered(#5/2/2024#, {"N2", "H2", "5"})
+               ' Closing, asked to save: yes, then the save is not confirmed.
+               OnMsgBox(DialogResult.Yes)
+               OnMsgBox(DialogResult.No)
+               f.Close()
+               Application.DoEvents()
+               Assert.Contains(f, MainForm.MdiChildren)
+               ' The head is saved, the lines fail: the list is cleared, so the document is not saved again.
+               Exec("DROP TABLE YAAF_GethDocDet")
+               OnMsgBox(DialogResult.Yes)
+               f.cmdOk.PerformClick()
+               Assert.Equal(0, f.GetList.Items.Count)
+               Assert.Equal(1, Query("SELECT * FROM YAAF_GethDocHead").Rows.Count)
            End Sub)
     End Sub
 

@@ -8,8 +8,8 @@ Public Class frmGetMTests
         Return CLng(Query("select max(RECID) as r from YAAF_OrderMDet").Rows(0)("r"))
     End Function
 
-    ''' <summary>A receipt of one line of routing N1 on day d, entered and saved as a user would.</summary>
-    Private Sub Receive(ByVal d As Date, ByVal qty As String, ByVal lot As String)
+    ''' <summary>A receipt of one line of routing N1 on day d, entered as a user would.</summary>
+    Private Function Entered(ByVal d As Date, ByVal qty As String, ByVal lot As String) As frmGetM
         Dim f = OpenFromToolbar(Of frmGetM)("getm")
         OnCalendar(d)
         f.cmdCalendar.PerformClick()
@@ -29,6 +29,12 @@ Public Class frmGetMTests
         f.lotNum.Text = lot
         f.RecNote.Text = "note " & lot
         f.cmdLineOk.PerformClick()
+        Return f
+    End Function
+
+    ''' <summary>The receipt entered as Entered does, saved.</summary>
+    Private Sub Receive(ByVal d As Date, ByVal qty As String, ByVal lot As String)
+        Dim f = Entered(d, qty, lot)
         OnMsgBox(DialogResult.Yes)
         f.cmdOk.PerformClick()
         Application.DoEvents()
@@ -58,6 +64,27 @@ Public Class frmGetMTests
                Assert.Equal(1, sums.DataGridView1.Rows.Count)
                Assert.Equal(4.0, CDbl(sums.DataGridView1.Rows(0).Cells("sumqty").Value))
                Assert.DoesNotContain(Messages, Function(m) m.Contains("התקלה"))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnsavedReceiptIsKeptAndAFailedSaveIsNotRepeated()
+        Ui(Sub()
+               StartProgram()
+               SeedOrder(10)
+               Dim f = Entered(#5/2/2024#, "4", "L1")
+               ' Closing, asked to save: yes, then the save is not confirmed.
+               OnMsgBox(DialogResult.Yes)
+               OnMsgBox(DialogResult.No)
+               f.Close()
+               Application.DoEvents()
+               Assert.Contains(f, MainForm.MdiChildren)
+               ' The head is saved, the lines fail: the list is cleared, so the document is not saved again.
+               Exec("DROP TABLE YAAF_GetMDocDet")
+               OnMsgBox(DialogResult.Yes)
+               f.cmdOk.PerformClick()
+               Assert.Equal(0, f.GetList.Items.Count)
+               Assert.Equal(1, Query("SELECT * FROM YAAF_GetMDocHead").Rows.Count)
            End Sub)
     End Sub
 

@@ -46,6 +46,30 @@ Public Class frmOrderMTests
     End Sub
 
     <Fact>
+    Public Sub UnsavedOrderIsKeptAndAFailedSaveIsNotOfferedAgain()
+        Ui(Sub()
+               StartProgram()
+               WorkData()
+               Dim f = NewOrder()
+               Routing(f, "N200")
+               AddLine(f, "פלדה", "מוט", "2")
+               ' Closing, asked to save: yes, then the save is not confirmed.
+               OnMsgBox(DialogResult.Yes)
+               OnMsgBox(DialogResult.No)
+               f.Close()
+               Application.DoEvents()
+               Assert.Contains(f, MainForm.MdiChildren)
+               Assert.Equal(1, f.OrderList.Items.Count)
+               ' The head is saved, the lines fail: the screen closes without asking to save again.
+               Exec("DROP TABLE YAAF_OrderMDet")
+               Save(f)
+               Assert.DoesNotContain(f, MainForm.MdiChildren)
+               Assert.Equal(1, Messages.Where(Function(m) m = "נתונים לא נשמרו" & vbCr & "האם לשמור?").Count())
+               Assert.Equal(1, Query("SELECT * FROM YAAF_OrderMHead").Rows.Count)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OrderOfTwoMaterialLinesIsSavedAndBrowsed()
         Ui(Sub()
                StartProgram()
