@@ -164,6 +164,18 @@ Public Module TestHarness
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Closes a screen with unsaved rows, answering its save prompt yes and the save's
+    ''' confirmation no: the screen stays open.
+    ''' </summary>
+    Public Sub CloseDecliningTheSave(ByVal f As Form)
+        OnMsgBox(DialogResult.Yes)
+        OnMsgBox(DialogResult.No)
+        f.Close()
+        Application.DoEvents()
+        Assert.Contains(f, MainForm.MdiChildren)
+    End Sub
+
     ''' <summary>Opens the main window's screen whose toolbar Tag is given, and returns it.</summary>
     Public Function OpenFromToolbar(Of T As Form)(ByVal tag As String) As T
         Dim item = MainForm.tbToolBar.Items.Cast(Of ToolStripItem)().First(Function(b) CStr(b.Tag) = tag)

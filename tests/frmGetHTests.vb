@@ -74,12 +74,7 @@ Public Class frmGetHTests
                StartProgram()
                SavedOrder()
                Dim f = Entered(#5/2/2024#, {"N2", "H2", "5"})
-               ' Closing, asked to save: yes, then the save is not confirmed.
-               OnMsgBox(DialogResult.Yes)
-               OnMsgBox(DialogResult.No)
-               f.Close()
-               Application.DoEvents()
-               Assert.Contains(f, MainForm.MdiChildren)
+               CloseDecliningTheSave(f)
                ' The head is saved, the lines fail: the list is cleared, so the document is not saved again.
                Exec("DROP TABLE YAAF_GethDocDet")
                OnMsgBox(DialogResult.Yes)

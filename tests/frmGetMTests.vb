@@ -73,12 +73,7 @@ Public Class frmGetMTests
                StartProgram()
                SeedOrder(10)
                Dim f = Entered(#5/2/2024#, "4", "L1")
-               ' Closing, asked to save: yes, then the save is not confirmed.
-               OnMsgBox(DialogResult.Yes)
-               OnMsgBox(DialogResult.No)
-               f.Close()
-               Application.DoEvents()
-               Assert.Contains(f, MainForm.MdiChildren)
+               CloseDecliningTheSave(f)
                ' The head is saved, the lines fail: the list is cleared, so the document is not saved again.
                Exec("DROP TABLE YAAF_GetMDocDet")
                OnMsgBox(DialogResult.Yes)

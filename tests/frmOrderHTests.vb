@@ -99,12 +99,7 @@ Public Class frmOrderHTests
                Dim f = NewOrder()
                Routing(f, "N200")
                AddPart(f, "H1", "5")
-               ' Closing, asked to save: yes, then the save is not confirmed.
-               OnMsgBox(DialogResult.Yes)
-               OnMsgBox(DialogResult.No)
-               f.Close()
-               Application.DoEvents()
-               Assert.Contains(f, MainForm.MdiChildren)
+               CloseDecliningTheSave(f)
                Assert.Equal(1, f.OrderList.Items.Count)
                ' The header is saved, the lines fail: the screen closes without asking to save again.
                Exec("DROP TABLE YAAF_OrderHDet")

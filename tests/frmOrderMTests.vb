@@ -53,12 +53,7 @@ Public Class frmOrderMTests
                Dim f = NewOrder()
                Routing(f, "N200")
                AddLine(f, "פלדה", "מוט", "2")
-               ' Closing, asked to save: yes, then the save is not confirmed.
-               OnMsgBox(DialogResult.Yes)
-               OnMsgBox(DialogResult.No)
-               f.Close()
-               Application.DoEvents()
-               Assert.Contains(f, MainForm.MdiChildren)
+               CloseDecliningTheSave(f)
                Assert.Equal(1, f.OrderList.Items.Count)
                ' The head is saved, the lines fail: the screen closes without asking to save again.
                Exec("DROP TABLE YAAF_OrderMDet")
