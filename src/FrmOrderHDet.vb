@@ -78,39 +78,39 @@ Friend Class FrmOrderHDet
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub ' a header cell: no row is chosen
-        Dim frm As TabPage
+        Dim tb As TabPage
         ' Cleared before the dialog so that closing it without a choice leaves y_n empty and
         ' nothing opens.
         y_n = ""
-        Dim frmSeeQ As New frmOrderSeeQ
-        frmSeeQ.nituvnum.Text = CStr(Me.DataGridView1.CurrentRow.Cells("NituvNum").Value)
-        frmSeeQ.worknum.Text = CStr(Me.DataGridView1.CurrentRow.Cells("workNum").Value)
-        frmSeeQ.ordernum.Text = CStr(Me.DataGridView1.CurrentRow.Cells("orderNum").Value)
-        frmSeeQ.ShowDialog()
+        Dim frm As New frmOrderSeeQ
+        frm.nituvnum.Text = CStr(Me.DataGridView1.CurrentRow.Cells("NituvNum").Value)
+        frm.worknum.Text = CStr(Me.DataGridView1.CurrentRow.Cells("workNum").Value)
+        frm.ordernum.Text = CStr(Me.DataGridView1.CurrentRow.Cells("orderNum").Value)
+        frm.ShowDialog()
         If y_n = "" Then
         Else
             Select Case y_n
                 Case "GetNituv"
                     ' The row values are read before Close, and ParentTabPage is handed on so the
                     ' new page returns to the same parent.
-                    frm = seeFrmSeeGetHDet("select * from seeGethDet where NituvNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("NituvNum").Value) & "'", "קבלת קשיחים לניתוב " & Me.DataGridView1.CurrentRow.Cells("NituvNum").Value, Me.ParentTabPage)
+                    tb = seeFrmSeeGetHDet("select * from seeGethDet where NituvNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("NituvNum").Value) & "'", "קבלת קשיחים לניתוב " & Me.DataGridView1.CurrentRow.Cells("NituvNum").Value, Me.ParentTabPage)
                     Me.Close()
                     ' Must follow Close, whose FormClosing handler selects ParentTabPage;
                     ' selecting the new page afterwards makes it the visible one.
-                    MainForm.TabControl1.SelectedTab = frm
+                    MainForm.TabControl1.SelectedTab = tb
                 Case "GetWork"
-                    frm = seeFrmSeeGetHDet("select * from seeGethDet where workNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("workNum").Value) & "'", "קבלת קשיחים למספר עבודה " & Me.DataGridView1.CurrentRow.Cells("workNum").Value, Me.ParentTabPage)
+                    tb = seeFrmSeeGetHDet("select * from seeGethDet where workNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("workNum").Value) & "'", "קבלת קשיחים למספר עבודה " & Me.DataGridView1.CurrentRow.Cells("workNum").Value, Me.ParentTabPage)
                     Me.Close()
-                    MainForm.TabControl1.SelectedTab = frm
+                    MainForm.TabControl1.SelectedTab = tb
                 Case "SeeOrder"
-                    frm = seeFrmOrderHDet("select * from seeOrderh where orderNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("orderNum").Value) & "'", "שורות להזמנה " & Me.DataGridView1.CurrentRow.Cells("orderNum").Value, Me.ParentTabPage)
+                    tb = seeFrmOrderHDet("select * from seeOrderh where orderNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("orderNum").Value) & "'", "שורות להזמנה " & Me.DataGridView1.CurrentRow.Cells("orderNum").Value, Me.ParentTabPage)
                     Me.Close()
-                    MainForm.TabControl1.SelectedTab = frm
+                    MainForm.TabControl1.SelectedTab = tb
                 Case "SeeOrdersWork"
-                    frm = seeFrmOrderHDet("select * from seeOrderh where workNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("workNum").Value) & "'", "שורות בהזמנות לפי מספר עבודה " & Me.DataGridView1.CurrentRow.Cells("workNum").Value, Me.ParentTabPage)
+                    tb = seeFrmOrderHDet("select * from seeOrderh where workNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("workNum").Value) & "'", "שורות בהזמנות לפי מספר עבודה " & Me.DataGridView1.CurrentRow.Cells("workNum").Value, Me.ParentTabPage)
                     Me.Close()
                     Me.Close()
-                    MainForm.TabControl1.SelectedTab = frm
+                    MainForm.TabControl1.SelectedTab = tb
             End Select
         End If
 

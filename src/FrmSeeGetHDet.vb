@@ -77,7 +77,7 @@ Friend Class FrmSeeGetHDet
         ' Clear y_n first so a choice left over from an earlier dialog is not acted on.
         y_n = ""
         Dim objForm As New frmOrderSeeQ
-        Dim tabPages As TabPage
+        Dim tb As TabPage
         objForm.nituvnum.Text = DataGridView1.CurrentRow.Cells("nituvNum").Value & ""
         objForm.worknum.Text = DataGridView1.CurrentRow.Cells("workNum").Value & ""
         objForm.ordernum.Text = DataGridView1.CurrentRow.Cells("orderNum").Value & ""
@@ -92,33 +92,33 @@ Friend Class FrmSeeGetHDet
 
                     ' Doubling each quote keeps the value inside the SQL literal; for example A'1
                     ' becomes 'A''1'.
-                    tabPages = Module1.seeFrmSeeGetHDet("select * from seeGetHDet where NituvNum='" & _
+                    tb = Module1.seeFrmSeeGetHDet("select * from seeGetHDet where NituvNum='" & _
                                    Replace(Convert.ToString(DataGridView1.CurrentRow.Cells("nituvNum").Value), "'", "''") & "'", "קבלת קשיחים לניתוב " & _
                                    DataGridView1.CurrentRow.Cells("NituvNum").Value, ParentTabPage)
                     ' Close runs FormClosing, which disposes this tab and selects ParentTabPage.
                     ' The next line must come after it so the new tab ends up selected instead.
                     Me.Close()
-                    MainForm.TabControl1.SelectedTab = tabPages
+                    MainForm.TabControl1.SelectedTab = tb
                 Case "GetWork"
-                    tabPages = Module1.seeFrmSeeGetHDet("select * from seeGetHDet where workNum='" & _
+                    tb = Module1.seeFrmSeeGetHDet("select * from seeGetHDet where workNum='" & _
                                    Replace(Convert.ToString(DataGridView1.CurrentRow.Cells("workNum").Value), "'", "''") & "'", "קבלת קשיחים למספר עבודה " & _
                                    DataGridView1.CurrentRow.Cells("workNum").Value, ParentTabPage)
                     Me.Close()
-                    MainForm.TabControl1.SelectedTab = tabPages
+                    MainForm.TabControl1.SelectedTab = tb
                 Case "SeeOrder"
-                    tabPages = Module1.seeFrmOrderHDet("select * from seeOrderh where orderNum='" & _
+                    tb = Module1.seeFrmOrderHDet("select * from seeOrderh where orderNum='" & _
                                    Replace(Convert.ToString(DataGridView1.CurrentRow.Cells("orderNum").Value), "'", "''") & "'", "שורות להזמנה " & _
                                    DataGridView1.CurrentRow.Cells("orderNum").Value, ParentTabPage)
                     Me.Close()
-                    MainForm.TabControl1.SelectedTab = tabPages
+                    MainForm.TabControl1.SelectedTab = tb
 
                 Case "SeeOrdersWork"
-                    tabPages = Module1.seeFrmOrderHDet("select * from seeOrderh where workNum='" & _
+                    tb = Module1.seeFrmOrderHDet("select * from seeOrderh where workNum='" & _
                                    Replace(Convert.ToString(DataGridView1.CurrentRow.Cells("workNum").Value), "'", "''") & "'", "שורות בהזמנות לפי מספר עבודה " & _
                                    DataGridView1.CurrentRow.Cells("workNum").Value, ParentTabPage)
                     Me.Close()
                     Me.Close()
-                    MainForm.TabControl1.SelectedTab = tabPages
+                    MainForm.TabControl1.SelectedTab = tb
 
             End Select
 

@@ -9,23 +9,23 @@ Friend Class FrmSeeGetMDet
         MainForm.TabControl1.SelectedTab = Me.ParentTabPage
     End Sub
 
-    Private Sub FrmOrderHead_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmSeeGetMDet_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Keeps the selected tab in step with the form in front.
         tabCtrl.SelectedTab = tabPag
         If Not tabCtrl.Visible Then tabCtrl.Visible = True
     End Sub
-    Private Sub FrmOrderHead_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmSeeGetMDet_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         Me.tabPagDispose()
     End Sub
 
 
-    Private Sub FrmOrderHead_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmSeeGetMDet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()
         End Select
     End Sub
-    Private Sub FrmOrderHead_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSeeGetMDet_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MainForm
     End Sub
     Public Sub DataBind(ByVal str As String)
@@ -63,30 +63,30 @@ Friend Class FrmSeeGetMDet
         frm.worknum.Text = DataGridView1.CurrentRow.Cells.Item("workNum").Value & ""
         frm.ordernum.Text = DataGridView1.CurrentRow.Cells.Item("orderNum").Value & ""
         frm.ShowDialog()
-        Dim frm1 As TabPage
+        Dim tb As TabPage
         If y_n = "" Then Exit Sub
         Select Case y_n
             Case "GetNituv"
                 ' The cell value is quoted as an SQL string literal, with each single quote
                 ' doubled; the tab title uses the raw value.
-                frm1 = seeFrmSeeGetMDet("select * from seeGetMDet where NituvNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("nituvnum").Value & "", "'", "''") & "'", "קבלת חומר לניתוב " & DataGridView1.CurrentRow.Cells.Item("nituvnum").Value, Me.ParentTabPage)
+                tb = seeFrmSeeGetMDet("select * from seeGetMDet where NituvNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("nituvnum").Value & "", "'", "''") & "'", "קבלת חומר לניתוב " & DataGridView1.CurrentRow.Cells.Item("nituvnum").Value, Me.ParentTabPage)
                 Me.Close()
-                MainForm.TabControl1.SelectedTab = frm1
+                MainForm.TabControl1.SelectedTab = tb
             Case "GetWork"
-                frm1 = seeFrmSeeGetMDet("select * from seeGetMDet where workNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("workNum").Value & "", "'", "''") & "'", "קבלת חומר למספר עבודה " & DataGridView1.CurrentRow.Cells.Item("workNum").Value, Me.ParentTabPage)
+                tb = seeFrmSeeGetMDet("select * from seeGetMDet where workNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("workNum").Value & "", "'", "''") & "'", "קבלת חומר למספר עבודה " & DataGridView1.CurrentRow.Cells.Item("workNum").Value, Me.ParentTabPage)
                 Me.Close()
                 ' Me.Close() fires FormClosing, which selects ParentTabPage; the new tab is
                 ' selected only after that so it ends up in front.
-                MainForm.TabControl1.SelectedTab = frm1
+                MainForm.TabControl1.SelectedTab = tb
             Case "SeeOrder"
-                frm1 = seeFrmOrderMDet("select * from seeOrderM where orderNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("orderNum").Value & "", "'", "''") & "'", "שורות להזמנה " & DataGridView1.CurrentRow.Cells.Item("orderNum").Value, Me.ParentTabPage)
+                tb = seeFrmOrderMDet("select * from seeOrderM where orderNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("orderNum").Value & "", "'", "''") & "'", "שורות להזמנה " & DataGridView1.CurrentRow.Cells.Item("orderNum").Value, Me.ParentTabPage)
                 Me.Close()
-                MainForm.TabControl1.SelectedTab = frm1
+                MainForm.TabControl1.SelectedTab = tb
             Case "SeeOrdersWork"
-                frm1 = seeFrmOrderMDet("select * from seeOrderM where workNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("workNum").Value & "", "'", "''") & "'", "שורות בהזמנות לפי מספר עבודה " & DataGridView1.CurrentRow.Cells.Item("workNum").Value, Me.ParentTabPage)
+                tb = seeFrmOrderMDet("select * from seeOrderM where workNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("workNum").Value & "", "'", "''") & "'", "שורות בהזמנות לפי מספר עבודה " & DataGridView1.CurrentRow.Cells.Item("workNum").Value, Me.ParentTabPage)
                 Me.Close()
                 Me.Close()
-                MainForm.TabControl1.SelectedTab = frm1
+                MainForm.TabControl1.SelectedTab = tb
         End Select
     End Sub
 

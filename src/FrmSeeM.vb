@@ -270,25 +270,25 @@ Public Class frmSeeM
 
             queryStrg = "SELECT sugName1 FROM YAAF_OrderMDet GROUP BY sugName1 ORDER BY sugName1"
 
-            Dim custDA1 As OleDbDataAdapter = New OleDbDataAdapter(queryStrg, cnString)
+            Dim sugDA1 As OleDbDataAdapter = New OleDbDataAdapter(queryStrg, cnString)
 
-            Dim CustDB1 As New DataSet()
-            custDA1.Fill(CustDB1)
+            Dim SugDB1 As New DataSet()
+            sugDA1.Fill(SugDB1)
 
-            Dim CustDT1 As DataTable = CustDB1.Tables(0)
+            Dim SugDT1 As DataTable = SugDB1.Tables(0)
 
-            sugName1.DataSource = CustDT1
+            sugName1.DataSource = SugDT1
 
             queryStrg = "SELECT sugName2 FROM YAAF_OrderMDet GROUP BY sugName2 ORDER BY sugName2"
 
-            Dim custDA2 As OleDbDataAdapter = New OleDbDataAdapter(queryStrg, cnString)
+            Dim sugDA2 As OleDbDataAdapter = New OleDbDataAdapter(queryStrg, cnString)
 
-            Dim CustDB2 As New DataSet()
-            custDA2.Fill(CustDB2)
+            Dim SugDB2 As New DataSet()
+            sugDA2.Fill(SugDB2)
 
-            Dim CustDT2 As DataTable = CustDB2.Tables(0)
+            Dim SugDT2 As DataTable = SugDB2.Tables(0)
 
-            sugName2.DataSource = CustDT2
+            sugName2.DataSource = SugDT2
             orderHead.Focus()
 
         Catch MyException As Exception

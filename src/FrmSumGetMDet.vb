@@ -17,24 +17,24 @@ Partial Friend Class FrmSumGetMDet
         MainForm.TabControl1.SelectedTab = ParentTabPage
     End Sub
 
-    Private Sub FrmOrderHead_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmSumGetMDet_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Keeps the tab strip in step with whichever child form is active.
         tabCtrl.SelectedTab = tabPag
         If Not tabCtrl.Visible Then tabCtrl.Visible = True
     End Sub
 
-    Private Sub FrmOrderHead_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmSumGetMDet_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         tabPagDispose()
     End Sub
 
-    Private Sub FrmOrderHead_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmSumGetMDet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()
         End Select
     End Sub
 
-    Private Sub FrmOrderHead_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSumGetMDet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MainForm
     End Sub
     Public Sub DataBind(ByVal str As String)

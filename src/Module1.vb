@@ -499,7 +499,7 @@ GoNxt:
     Public Sub UpdateAvGETHstr(ByVal tbl As String, ByVal son As String, ByVal orderNum As String, ByVal starStr As String)
         Try
             Dim str As String
-            Dim strObtanoSpkH As String
+            Dim strGETH As String
             Dim avNum As String
             str = "SELECT * from " & tbl & " where son='" & Replace(son, "'", "''") & "' AND orderNum='" & Replace(orderNum, "'", "''") & "'"
             Dim da As New OleDb.OleDbDataAdapter(str, cnString)
@@ -514,29 +514,29 @@ GoNxt:
                 avNum = ds.Tables(0).Rows(0).Item("av").ToString
                 ds.Dispose()
                 da.Dispose()
-                strObtanoSpkH = getGETHstr(avNum)
+                strGETH = getGETHstr(avNum)
                 ' With no current marker, the new entry stands alone with no leading comma.
-                If strObtanoSpkH = "" Then
-                    strObtanoSpkH = starStr & orderNum
+                If strGETH = "" Then
+                    strGETH = starStr & orderNum
                 Else
                     ' The first whole entry "*orderNum" is removed: with the marker between commas
                     ' it matches as ",*orderNum," wherever it stands, and never a longer order
                     ' number that begins with orderNum. Example: "*12,*123" with orderNum 12 and
                     ' starStr "" becomes "*123", then "*123,12".
-                    strObtanoSpkH = ReplaceFirst("," & strObtanoSpkH & ",", ",*" & orderNum & ",", ",").Trim(","c)
+                    strGETH = ReplaceFirst("," & strGETH & ",", ",*" & orderNum & ",", ",").Trim(","c)
 
-                    If strObtanoSpkH <> "" Then
-                        strObtanoSpkH = strObtanoSpkH & ","
+                    If strGETH <> "" Then
+                        strGETH = strGETH & ","
 
-                        strObtanoSpkH = strObtanoSpkH & starStr & orderNum
+                        strGETH = strGETH & starStr & orderNum
                     Else
 
-                        strObtanoSpkH = strObtanoSpkH & starStr & orderNum
+                        strGETH = strGETH & starStr & orderNum
                     End If
 
                 End If
 
-                str = "UPDATE [נתוני עבודה] set [נתוני עבודה].[יעף קב קשיחים]='" & Replace(strObtanoSpkH, "'", "''") & "' WHERE [נתוני עבודה].[מס ניתוב]='" & Replace(avNum, "'", "''") & "' AND [נתוני עבודה].[כמ R/C]>=0"
+                str = "UPDATE [נתוני עבודה] set [נתוני עבודה].[יעף קב קשיחים]='" & Replace(strGETH, "'", "''") & "' WHERE [נתוני עבודה].[מס ניתוב]='" & Replace(avNum, "'", "''") & "' AND [נתוני עבודה].[כמ R/C]>=0"
 
                 ExecuteDataLog(str)
 

@@ -82,14 +82,14 @@ Public Class frmEditOneOH
         End If
 
         'Updating...
-        Dim slq As String
+        Dim sql As String
         ' Doubling single quotes keeps the part number inside its SQL string literal; Val reads
         ' the leading digits of the quantity.
-        slq = "UPDATE YAAF_OrderHDet set HardNum='" & Replace(HardNum.Text, "'", "''") & "', Qty=" & Val(Qty.Text) & _
+        sql = "UPDATE YAAF_OrderHDet set HardNum='" & Replace(HardNum.Text, "'", "''") & "', Qty=" & Val(Qty.Text) & _
             " WHERE YAAF_OrderHDet.OHLineID=" & OHLineID
 
         ' The dialog closes once the row is saved; a failed save leaves it open.
-        If ExecuteDataLog(slq, "") Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        If ExecuteDataLog(sql, "") Then Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 #End Region
 

@@ -14,7 +14,7 @@ Friend Class frmGetMorderByNituv
     ''' <summary>
     ''' This works over the grid because KeyPreview is on.
     ''' </summary>
-    Private Sub frmGetHorderByNituv_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmGetMorderByNituv_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
 
         Select Case KeyCode

@@ -25,7 +25,7 @@ Public Class frmOrderH
     ''' <summary>
     ''' Keeps the tab strip pointing at whichever order form is active.
     ''' </summary>
-    Private Sub frmOrderM_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmOrderH_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         tabCtrl.SelectedTab = tabPag
         If Not tabCtrl.Visible Then tabCtrl.Visible = True
     End Sub
@@ -34,7 +34,7 @@ Public Class frmOrderH
     ''' Any rows in the list count as unsaved. Cancel, or a save that did not go through, keeps the
     ''' form open. Every path that lets it close disposes the tab page.
     ''' </summary>
-    Private Sub frmOrderM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmOrderH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
         If OrderList.Items.Count > 0 Then
             Question = MsgBox("נתונים לא נשמרו" & Chr(13) & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
@@ -54,7 +54,7 @@ Public Class frmOrderH
     ''' <summary>
     ''' countM numbers part entries starting at 1.
     ''' </summary>
-    Private Sub frmOrderM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOrderH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MainForm
         countM = 1
         cmdCalendar.Focus()

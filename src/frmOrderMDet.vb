@@ -73,11 +73,11 @@ Class FrmOrderMDet
         ' Cleared before the dialog, so an old choice is never reused and an empty value opens
         ' nothing.
         y_n = ""
-        Dim ctForm1 As New frmOrderSeeQ
-        ctForm1.nituvnum.Text = DataGridView1.CurrentRow.Cells("nituvnum").Value
-        ctForm1.worknum.Text = DataGridView1.CurrentRow.Cells("worknum").Value
-        ctForm1.ordernum.Text = DataGridView1.CurrentRow.Cells("ordernum").Value
-        ctForm1.ShowDialog()
+        Dim frm As New frmOrderSeeQ
+        frm.nituvnum.Text = DataGridView1.CurrentRow.Cells("nituvnum").Value
+        frm.worknum.Text = DataGridView1.CurrentRow.Cells("worknum").Value
+        frm.ordernum.Text = DataGridView1.CurrentRow.Cells("ordernum").Value
+        frm.ShowDialog()
         If y_n = "" Then Exit Sub
         Dim tb As TabPage
         Select Case y_n

@@ -34,7 +34,7 @@ Friend Class frmSeeMopenLines
     End Sub
 
 
-    Private Sub frmSeeMopenLinesKeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmSeeMopenLines_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As System.Windows.Forms.Keys = eventArgs.KeyCode
 
         If KeyCode = System.Windows.Forms.Keys.Escape Then

@@ -109,18 +109,18 @@ Public Class frmSeeOneQ
         f.aqnum_key13()
         Me.Close()
         f.tabCtrl = Mainform.TabControl1
-        Dim tabPag As New TabPage
-        tabPag.Parent = Mainform.TabControl1
-        tabPag.Text = f.Text
-        tabPag.Show()
-        f.tabPag = tabPag
+        Dim newPag As New TabPage
+        newPag.Parent = Mainform.TabControl1
+        newPag.Text = f.Text
+        newPag.Show()
+        f.tabPag = newPag
 
         ' Set before Show as well as in the screen's Load: Mono hangs, or leaves a window
         ' behind, when an MDI child gets its parent only after its window is made.
         f.MdiParent = MainForm
         f.Show()
         f.cmdaOk.Focus()
-        MainForm.TabControl1.SelectedTab = tabPag
+        MainForm.TabControl1.SelectedTab = newPag
     End Sub
 
     Private Sub cmdAnsDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAnsDoc.Click

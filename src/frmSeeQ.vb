@@ -110,35 +110,35 @@ Partial Public Class frmSeeQ
             val.Focus()
             Exit Sub
         End If
-        Dim tbl As String = ""
+        Dim sqlWhere As String = ""
         Dim filertHead As String = ""
         If qNum.Checked Then
             ' Doubling single quotes keeps the value inside the SQL string literal: ab'c is sent
             ' as 'ab''c'.
-            tbl = "where auto=0 and qNum='" & Replace(val.Text, "'", "''") & "'"
+            sqlWhere = "where auto=0 and qNum='" & Replace(val.Text, "'", "''") & "'"
             filertHead = "מספר שאלה=" & val.Text
         ElseIf rec_date.Checked Then
             ' The date filters compare for an exact match on midnight: a yyyy-MM-dd value becomes
             ' 'yyyy-MM-dd 00:00:00', so only stored values at exactly midnight of that day will
             ' match.
-            tbl = "where auto=0 and intQdate='" & Replace(val.Text, "'", "''") & " 00:00:00'"
+            sqlWhere = "where auto=0 and intQdate='" & Replace(val.Text, "'", "''") & " 00:00:00'"
             filertHead = "תאריך שאלה " & val.Text
         ElseIf ansDate.Checked Then
-            tbl = "where auto=0 and intAdate='" & Replace(val.Text, "'", "''") & " 00:00:00'"
+            sqlWhere = "where auto=0 and intAdate='" & Replace(val.Text, "'", "''") & " 00:00:00'"
             filertHead = "תאריך תשובה " & val.Text
         ElseIf cust.Checked Then
-            tbl = "where auto=0 and  cust like '%" & Replace(val.Text, "'", "''") & "%'"
+            sqlWhere = "where auto=0 and  cust like '%" & Replace(val.Text, "'", "''") & "%'"
             filertHead = "לקוח מכיל " & val.Text
         ElseIf Nituv.Checked Then
-            tbl = "where auto=0 and  nituvNum='" & Replace(val.Text, "'", "''") & "'"
+            sqlWhere = "where auto=0 and  nituvNum='" & Replace(val.Text, "'", "''") & "'"
             filertHead = "מספר ניתוב=" & val.Text
         ElseIf work.Checked Then
-            tbl = "where auto=0 and  workNum='" & Replace(val.Text, "'", "''") & "'"
+            sqlWhere = "where auto=0 and  workNum='" & Replace(val.Text, "'", "''") & "'"
             filertHead = "מספר עבודה=" & val.Text
         ElseIf item.Checked Then
             ' Unlike the other filters, the item filter does not add auto=0, so it returns rows
             ' with any auto value.
-            tbl = "where itemNum='" & Replace(val.Text, "'", "''") & "'"
+            sqlWhere = "where itemNum='" & Replace(val.Text, "'", "''") & "'"
             filertHead = "מספר פריט=" & val.Text
         End If
         Dim srchQ As New FrmSeeQDet
@@ -147,7 +147,7 @@ Partial Public Class frmSeeQ
         srchQ.Label1.Text = "שאלות פתוחות" & srchQ.filertHead
         srchQ.ParentTabPage = tabPag
         ' The filtered search reads seeQ, while the exact search and the full list read YAAF_Q.
-        srchQ.DataBind("select * from seeQ " & tbl & " order by ID DESC")
+        srchQ.DataBind("select * from seeQ " & sqlWhere & " order by ID DESC")
         srchQ.tabCtrl = MainForm.TabControl1
         Dim tabPage1 As New TabPage()
         tabPage1.Parent = MainForm.TabControl1
