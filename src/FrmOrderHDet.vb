@@ -109,7 +109,6 @@ Friend Class FrmOrderHDet
                 Case "SeeOrdersWork"
                     tb = seeFrmOrderHDet("select * from seeOrderh where workNum='" & SqlText(Me.DataGridView1.CurrentRow.Cells("workNum").Value) & "'", "שורות בהזמנות לפי מספר עבודה " & Me.DataGridView1.CurrentRow.Cells("workNum").Value, Me.ParentTabPage)
                     Me.Close()
-                    Me.Close()
                     MainForm.TabControl1.SelectedTab = tb
             End Select
         End If

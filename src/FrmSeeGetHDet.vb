@@ -117,7 +117,6 @@ Friend Class FrmSeeGetHDet
                                    Replace(Convert.ToString(DataGridView1.CurrentRow.Cells("workNum").Value), "'", "''") & "'", "שורות בהזמנות לפי מספר עבודה " & _
                                    DataGridView1.CurrentRow.Cells("workNum").Value, ParentTabPage)
                     Me.Close()
-                    Me.Close()
                     MainForm.TabControl1.SelectedTab = tb
 
             End Select

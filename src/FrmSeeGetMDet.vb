@@ -85,7 +85,6 @@ Friend Class FrmSeeGetMDet
             Case "SeeOrdersWork"
                 tb = seeFrmOrderMDet("select * from seeOrderM where workNum='" & Replace(DataGridView1.CurrentRow.Cells.Item("workNum").Value & "", "'", "''") & "'", "שורות בהזמנות לפי מספר עבודה " & DataGridView1.CurrentRow.Cells.Item("workNum").Value, Me.ParentTabPage)
                 Me.Close()
-                Me.Close()
                 MainForm.TabControl1.SelectedTab = tb
         End Select
     End Sub

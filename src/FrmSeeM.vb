@@ -91,15 +91,11 @@ Public Class frmSeeM
 
     Private Sub cmdOrderCalendar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOrderCalendar.Click
         Dim tempDate As Date
-        Dim x As Boolean
-        Dim y As Date
         tempDate = Today
-        x = frmCalendar.GetDate(tempDate)
-        If x Then
+        If frmCalendar.GetDate(tempDate) Then
             ' The date is written as a four-digit year, then two-digit month and day, because that
             ' is the form the search query appends " 00:00:00" to.
             orderHead.Text = Format(tempDate, "yyyy-MM-dd")
-            y = New Date(1900, 1, 1)
             cmdFinfOrderHead.Focus()
         End If
     End Sub
@@ -107,13 +103,9 @@ Public Class frmSeeM
 
     Private Sub cmdGetMCalendar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGetMCalendar.Click
         Dim tempDate As Date
-        Dim x As Boolean
-        Dim y As Date
         tempDate = Today
-        x = frmCalendar.GetDate(tempDate)
-        If x Then
+        If frmCalendar.GetDate(tempDate) Then
             GetMDate.Text = Format(tempDate, "yyyy-MM-dd")
-            y = New Date(1900, 1, 1)
             cmdFinfGetHead.Focus()
 
         End If

@@ -19,8 +19,7 @@ Friend Class FrmSeeQDet
     End Sub
 
     Private Sub FrmSeeQDet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim KeyCode As Long = e.KeyCode
-        Select Case KeyCode
+        Select Case e.KeyCode
             Case System.Windows.Forms.Keys.Escape
                 Me.Close()
         End Select

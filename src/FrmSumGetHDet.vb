@@ -20,9 +20,8 @@ Friend Class FrmSumGetHDet
         tabPagDispose()
     End Sub
     Private Sub FrmSumGetHDet_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim KeyCode As System.Windows.Forms.Keys = eventArgs.KeyCode
         ' KeyPreview lets Escape close the form even when the grid has focus.
-        If KeyCode = System.Windows.Forms.Keys.Escape Then
+        If eventArgs.KeyCode = System.Windows.Forms.Keys.Escape Then
             Me.Close()
         End If
     End Sub

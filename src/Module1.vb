@@ -85,12 +85,12 @@ GoNxt:
     Public Function CheckDatabaseExists(ByVal server As String, ByVal [database] As String) As Boolean
         Try
             Dim cnStr As String = "Data Source=" & server & "; Initial Catalog=master; Uid=" & Uid & "; Pwd=" & Pwd & ";"
-            Dim sql As String = ("select * from master.dbo.sysdatabases where name='" & Replace([database], "'", "''") & "'")
+            Dim sql As String = "select * from master.dbo.sysdatabases where name='" & Replace([database], "'", "''") & "'"
             Dim ret As Boolean = False
             'Open connection.
-            Using cn As New SqlClient.SqlConnection((cnStr))
+            Using cn As New SqlClient.SqlConnection(cnStr)
                 cn.Open()
-                Using cm As New SqlClient.SqlCommand((sql), cn)
+                Using cm As New SqlClient.SqlCommand(sql, cn)
                     Using dr As SqlClient.SqlDataReader = cm.ExecuteReader()
                         ret = dr.HasRows
                     End Using
@@ -649,8 +649,7 @@ GoNxt:
     Public Sub UpdObtanoOrderH()
         Dim str As String
         Try
-            Dim conn As New OleDbConnection
-            conn = New OleDbConnection(cnString)
+            Dim conn As New OleDbConnection(cnString)
             conn.Open()
             Dim upd As New OleDbCommand("", conn)
             Try
@@ -702,8 +701,7 @@ GoNxt:
     Public Sub Upd_CloseRec()
         Dim str As String
         Try
-            Dim conn As New OleDbConnection
-            conn = New OleDbConnection(cnString)
+            Dim conn As New OleDbConnection(cnString)
             conn.Open()
             Dim upd As New OleDbCommand("", conn)
             Try
@@ -748,8 +746,7 @@ GoNxt:
             Dim NewMcode As String = Format(Now, "ddMMyyyyhhmmss")
 
             Dim str As String = "INSERT INTO OBTANO_COUNTM_INDEX (DateTimeKey) VALUES ('" & NewMcode & "')"
-            Dim conn As New OleDbConnection
-            conn = New OleDbConnection(cnString)
+            Dim conn As New OleDbConnection(cnString)
             conn.Open()
             Dim upd As New OleDbCommand(str, conn)
             upd.ExecuteNonQuery()
@@ -847,8 +844,7 @@ GoNxt:
             If TempCnString = "" Then TempCnString = cnString
             Dim cmd As OleDbCommand
 
-            Dim conn As New OleDbConnection
-            conn = New OleDbConnection(TempCnString)
+            Dim conn As New OleDbConnection(TempCnString)
             conn.Open()
             cmd = New OleDbCommand(STR, conn)
             cmd.ExecuteNonQuery()
@@ -856,8 +852,7 @@ GoNxt:
             addToLog("upd: done.")
 
 
-            Dim conn1 As New OleDbConnection
-            conn1 = New OleDbConnection(TempCnString)
+            Dim conn1 As New OleDbConnection(TempCnString)
             conn1.Open()
             cmd = New OleDbCommand("select * from yaaf", conn1)
             cmd.ExecuteNonQuery()

@@ -5,8 +5,7 @@ Friend Class frmEditConf
     ''' KeyPreview is set on the form, so Escape closes it even while a text box has focus.
     ''' </summary>
     Private Sub frmEditConf_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim KeyCode As System.Windows.Forms.Keys = eventArgs.KeyCode
-        If KeyCode = System.Windows.Forms.Keys.Escape Then Me.Close()
+        If eventArgs.KeyCode = System.Windows.Forms.Keys.Escape Then Me.Close()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click

@@ -12,8 +12,7 @@ Friend Class frmGetHorderByNituv
     End Sub
     '------------21/10/09
     Private Sub frmGetHorderByNituv_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim KeyCode As Short = eventArgs.KeyCode
-        Select Case KeyCode
+        Select Case eventArgs.KeyCode
             Case System.Windows.Forms.Keys.Escape
                 DialogResult = Windows.Forms.DialogResult.No
                 Me.Close()

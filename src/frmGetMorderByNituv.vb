@@ -15,9 +15,7 @@ Friend Class frmGetMorderByNituv
     ''' This works over the grid because KeyPreview is on.
     ''' </summary>
     Private Sub frmGetMorderByNituv_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim KeyCode As Short = eventArgs.KeyCode
-
-        Select Case KeyCode
+        Select Case eventArgs.KeyCode
             Case System.Windows.Forms.Keys.Escape 'כשלוחצים על אסקייפ
                 Me.DialogResult = System.Windows.Forms.DialogResult.No
                 Me.Close()

@@ -471,8 +471,7 @@ Public Class frmOrderH
             Exit Sub
         End If
         Try
-            Dim MyConnection As OleDb.OleDbConnection = New OleDb.OleDbConnection
-            MyConnection = New OleDb.OleDbConnection(cnString)
+            Dim MyConnection As New OleDb.OleDbConnection(cnString)
             MyConnection.Open()
             Dim myCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand("", MyConnection)
             Dim headSaved As Boolean = False
@@ -512,8 +511,7 @@ Public Class frmOrderH
 
                 addToLog("upd: done.")
 
-                Dim MyConnection1 As OleDb.OleDbConnection = New OleDb.OleDbConnection
-                MyConnection1 = New OleDb.OleDbConnection(cnString)
+                Dim MyConnection1 As New OleDb.OleDbConnection(cnString)
                 MyConnection1.Open()
                 Dim myCmd1 As OleDb.OleDbCommand = New OleDb.OleDbCommand("select * from yaaf", MyConnection1)
                 myCmd1.ExecuteNonQuery()

@@ -101,7 +101,6 @@ Class FrmOrderMDet
             Case "SeeOrdersWork"
                 tb = seeFrmOrderMDet("select * from seeOrderM where workNum='" & SqlQuote(DataGridView1.CurrentRow.Cells("workNum").Value) & "'", "שורות בהזמנות לפי מספר עבודה " & DataGridView1.CurrentRow.Cells("workNum").Value, ParentTabPage)
                 Me.Close()
-                Me.Close()
                 MainForm.TabControl1.SelectedTab = tb
         End Select
 

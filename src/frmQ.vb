@@ -82,11 +82,9 @@ Public Class frmQ
         Call AllRadio_Enabled(False)
         Call Q_Controls_Enabled(True)
         lblQ.Text = "QA"
-        Dim selectedDate As Date
-        selectedDate = Today()
         ' qDate is never enabled for typing. It is only set here or by the calendar button, so it
         ' is always in yyyy-MM-dd form, which the notes marker depends on.
-        Me.qDate.Text = Format(selectedDate, "yyyy-MM-dd")
+        Me.qDate.Text = Format(Today, "yyyy-MM-dd")
         qNum.Focus()
     End Sub
 
@@ -94,9 +92,7 @@ Public Class frmQ
         Call AllRadio_Enabled(False)
         Call Q_Controls_Enabled(True)
         lblQ.Text = "MRB"
-        Dim selectedDate As Date
-        selectedDate = Today()
-        Me.qDate.Text = Format(selectedDate, "yyyy-MM-dd")
+        Me.qDate.Text = Format(Today, "yyyy-MM-dd")
         qNum.Focus()
     End Sub
 
@@ -113,9 +109,7 @@ Public Class frmQ
         Call AllRadio_Enabled(False)
         Call A_Controls_Enabled(True)
         lblA.Text = "QA"
-        Dim selectedDate As Date
-        selectedDate = Today()
-        Me.aDate.Text = Format(selectedDate, "yyyy-MM-dd")
+        Me.aDate.Text = Format(Today, "yyyy-MM-dd")
         aqNum.Focus()
     End Sub
 
@@ -123,9 +117,7 @@ Public Class frmQ
         Call AllRadio_Enabled(False)
         Call A_Controls_Enabled(True)
         lblA.Text = "MRB"
-        Dim selectedDate As Date
-        selectedDate = Today()
-        Me.aDate.Text = Format(selectedDate, "yyyy-MM-dd")
+        Me.aDate.Text = Format(Today, "yyyy-MM-dd")
         aqNum.Focus()
     End Sub
 
@@ -193,7 +185,6 @@ Public Class frmQ
             Dim DtSet As System.Data.DataSet
             Dim MyCommand As OleDbDataAdapter
             Dim sqlCmd As OleDbCommand
-            MyConnection = New System.Data.OleDb.OleDbConnection
             MyConnection = New System.Data.OleDb.OleDbConnection(cnString)
             MyConnection.Open()
             sqlCmd = New OleDbCommand("", MyConnection)
@@ -443,7 +434,6 @@ Public Class frmQ
         Try
             Dim MyConnection As System.Data.OleDb.OleDbConnection
             Dim sqlCmd As OleDbCommand
-            MyConnection = New System.Data.OleDb.OleDbConnection
             MyConnection = New System.Data.OleDb.OleDbConnection(cnString)
             MyConnection.Open()
             sqlCmd = New OleDbCommand("", MyConnection)

@@ -35,9 +35,7 @@ Friend Class frmSeeMopenLines
 
 
     Private Sub frmSeeMopenLines_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim KeyCode As System.Windows.Forms.Keys = eventArgs.KeyCode
-
-        If KeyCode = System.Windows.Forms.Keys.Escape Then
+        If eventArgs.KeyCode = System.Windows.Forms.Keys.Escape Then
             Me.Close()
         End If
     End Sub

@@ -22,8 +22,7 @@ Public Class frmSeeOneQ
 
 
     Private Sub frmSeeOneQ_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim eventArgs1 As System.Windows.Forms.KeyEventArgs = eventArgs
-        Select Case eventArgs1.KeyCode
+        Select Case eventArgs.KeyCode
             Case Windows.Forms.Keys.Escape
                 Me.Close()
         End Select
@@ -132,7 +131,7 @@ Public Class frmSeeOneQ
     End Sub
 
     Private Sub cmdUpdDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdDoc.Click
-        Dim s As String, ChangeDate As String
+        Dim s As String
         commOpen.InitialDirectory = docpath
         commOpen.Filter = "Word files (*.docx)|*.docx|Word files (*.doc)|*.doc|PDF files (*.pdf)|*.pdf"
 
@@ -150,7 +149,7 @@ Public Class frmSeeOneQ
     End Sub
 
     Private Sub cmdUpdAnsDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdAnsDoc.Click
-        Dim s As String, ChangeDate As String
+        Dim s As String
         commOpen.InitialDirectory = docpath
         commOpen.Filter = "Word files (*.docx)|*.docx|Word files (*.doc)|*.doc|PDF files (*.pdf)|*.pdf"
 

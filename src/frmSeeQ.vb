@@ -145,7 +145,6 @@ Partial Public Class frmSeeQ
         srchQ.ParentTabPage = tabPag
         srchQ.filertHead = " לפי " & filertHead
         srchQ.Label1.Text = "שאלות פתוחות" & srchQ.filertHead
-        srchQ.ParentTabPage = tabPag
         ' The filtered search reads seeQ, while the exact search and the full list read YAAF_Q.
         srchQ.DataBind("select * from seeQ " & sqlWhere & " order by ID DESC")
         srchQ.tabCtrl = MainForm.TabControl1
