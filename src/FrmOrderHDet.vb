@@ -59,7 +59,7 @@ Friend Class FrmOrderHDet
         Catch ex As Exception
             ' On failure the grid keeps its previous binding.
             Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
             Exit Sub
         End Try
     End Sub

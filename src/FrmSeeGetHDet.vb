@@ -62,7 +62,7 @@ Friend Class FrmSeeGetHDet
 
         Catch ex As Exception
             Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
 
         End Try
     End Sub

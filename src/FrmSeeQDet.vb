@@ -42,7 +42,7 @@ Friend Class FrmSeeQDet
             Me.DataGridView1.DataSource = bs
         Catch ex As Exception
             Cursor = Cursors.Default
-            Call CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            Call CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -93,7 +93,7 @@ Friend Class FrmSeeQDet
             paintCells()
 
         Catch ex As Exception
-            MsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message, MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading + MsgBoxStyle.Critical, "שים לב")
+            MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading + MsgBoxStyle.Critical, "שים לב")
         End Try
     End Sub
     ''' <summary>

@@ -46,7 +46,7 @@ Friend Class FrmSumGetHDet
             Me.DataGridView1.DataSource = bs
         Catch ex As Exception
             Me.Cursor = System.Windows.Forms.Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
 
     End Sub

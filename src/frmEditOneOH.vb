@@ -43,7 +43,7 @@ Public Class frmEditOneOH
             HardNum.Focus()
 
         Catch ex As Exception
-            MsgBox("התקלה הבאה אירעה" & Chr(13) + ex.Message, MsgBoxStyle.MsgBoxRtlReading + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Critical, "שים לב")
+            MsgBox("התקלה הבאה אירעה" & vbCr + ex.Message, MsgBoxStyle.MsgBoxRtlReading + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Critical, "שים לב")
         End Try
     End Sub
 #End Region
@@ -97,7 +97,7 @@ Public Class frmEditOneOH
         Dim c As Integer
         c = Asc(e.KeyChar)
         ' Enter moves focus back to the part number.
-        If c = 13 Then HardNum.Focus()
+        If c = Keys.Enter Then HardNum.Focus()
         ' Blocks printable keys other than digits 0-9; control keys below 32, such as Backspace,
         ' still pass.
         If (c < 48 Or c > 57) And c >= 32 Then e.Handled = True

@@ -29,7 +29,7 @@ Public Class frmGetH
     Private Sub frmGetH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
         If GetList.Items.Count > 0 Then
-            Question = MsgBox("נתונים לא נשמרו" & Chr(13) & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
+            Question = MsgBox("נתונים לא נשמרו" & vbCr & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
             If Question = MsgBoxResult.Cancel Then
                 e.Cancel = True
             ElseIf Question = MsgBoxResult.Yes Then
@@ -105,7 +105,7 @@ Public Class frmGetH
     End Sub
 
     Private Sub NituvNum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NituvNum.KeyPress
-        If Asc(e.KeyChar) = 13 Then cmdFindLine_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Enter Then cmdFindLine_Click(Me, e)
     End Sub
 
     ''' <summary>
@@ -113,16 +113,16 @@ Public Class frmGetH
     ''' </summary>
     Private Sub Qty_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Qty.KeyPress
         Dim Keyascii As Integer = Asc(e.KeyChar)
-        If Keyascii = 13 Then RecNote.Focus()
+        If Keyascii = Keys.Enter Then RecNote.Focus()
         If (Keyascii > 47 And Keyascii < 58) = False And Keyascii >= 32 Then e.Handled = True
     End Sub
 
     Private Sub RecNote_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RecNote.KeyPress
-        If Asc(e.KeyChar) = 13 Then cmdLineOk_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Enter Then cmdLineOk_Click(Me, e)
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        If MsgBox("לא ניתן לשחזר" & Chr(13) & "האם לבטל הכל?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") = MsgBoxResult.Yes Then
+        If MsgBox("לא ניתן לשחזר" & vbCr & "האם לבטל הכל?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") = MsgBoxResult.Yes Then
             ' Clearing first makes FormClosing skip its save prompt.
             GetList.Items.Clear()
             Me.Close()
@@ -137,11 +137,11 @@ Public Class frmGetH
         ' A line picked and given a quantity but not yet confirmed is added first.
         If Qty.Enabled AndAlso Qty.Text <> "" Then cmdLineOk_Click(Me, e)
         If GetList.Items.Count = 0 Then
-            CMsgBox("לא ניתן לשמור" & Chr(13) & "ללא נתונים")
+            CMsgBox("לא ניתן לשמור" & vbCr & "ללא נתונים")
             Exit Sub
         End If
         Me.Focus()
-        If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & Chr(13) & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
+        If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & vbCr & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
             Exit Sub
         End If
         Dim headSaved As Boolean = False
@@ -187,7 +187,7 @@ Public Class frmGetH
             ' Once the head is saved the list is cleared, so that the document is not saved twice.
             If headSaved Then GetList.Items.Clear()
             Me.Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 

@@ -31,7 +31,7 @@ Public Class frmGetM
     Private Sub frmGetM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
         If GetList.Items.Count > 0 Then
-            Question = MsgBox("נתונים לא נשמרו" & Chr(13) & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
+            Question = MsgBox("נתונים לא נשמרו" & vbCr & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
             If Question = MsgBoxResult.Cancel Then
                 e.Cancel = True
             ElseIf Question = MsgBoxResult.Yes Then
@@ -97,7 +97,7 @@ Public Class frmGetM
             Qty.Focus()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -145,7 +145,7 @@ Public Class frmGetM
     End Sub
 
     Private Sub NituvNum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NituvNum.KeyPress
-        If Asc(e.KeyChar) = 13 Then cmdFindLine_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Enter Then cmdFindLine_Click(Me, e)
     End Sub
 
     ''' <summary>
@@ -153,7 +153,7 @@ Public Class frmGetM
     ''' </summary>
     Private Sub Qty_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Qty.KeyPress
         Dim Keyascii As Integer = Asc(e.KeyChar)
-        If Keyascii = 13 Then lotNum.Focus()
+        If Keyascii = Keys.Enter Then lotNum.Focus()
         If Keyascii = 46 Then
             If InStr(Qty.Text, ".") > 0 Then e.Handled = True
         ElseIf (Keyascii > 47 And Keyascii < 58) = False And Keyascii >= 32 Then
@@ -162,11 +162,11 @@ Public Class frmGetM
     End Sub
 
     Private Sub lotNum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lotNum.KeyPress
-        If Asc(e.KeyChar) = 13 Then RecNote.Focus()
+        If Asc(e.KeyChar) = Keys.Enter Then RecNote.Focus()
     End Sub
 
     Private Sub RecNote_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RecNote.KeyPress
-        If Asc(e.KeyChar) = 13 Then cmdLineOk_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Enter Then cmdLineOk_Click(Me, e)
     End Sub
 
     ''' <summary>
@@ -194,7 +194,7 @@ Public Class frmGetM
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        If MsgBox("לא ניתן לשחזר" & Chr(13) & "האם לבטל הכל?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") = MsgBoxResult.Yes Then
+        If MsgBox("לא ניתן לשחזר" & vbCr & "האם לבטל הכל?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") = MsgBoxResult.Yes Then
             ' Clearing first makes FormClosing skip its save prompt.
             GetList.Items.Clear()
             Me.Close()
@@ -216,11 +216,11 @@ Public Class frmGetM
             cmdLineOk_Click(Me, e)
         End If
         If GetList.Items.Count = 0 Then
-            CMsgBox("לא ניתן לשמור" & Chr(13) & "ללא נתונים")
+            CMsgBox("לא ניתן לשמור" & vbCr & "ללא נתונים")
             Exit Sub
         End If
         Me.Focus()
-        If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & Chr(13) & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
+        If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & vbCr & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
             Exit Sub
         End If
         Dim headSaved As Boolean = False
@@ -266,7 +266,7 @@ Public Class frmGetM
             ' Once the head is saved the list is cleared, so that the document is not saved twice.
             If headSaved Then GetList.Items.Clear()
             Me.Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 End Class

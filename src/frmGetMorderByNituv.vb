@@ -59,7 +59,7 @@ Friend Class frmGetMorderByNituv
 
         Catch ex As Exception
             Cursor = System.Windows.Forms.Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -101,7 +101,7 @@ Friend Class frmGetMorderByNituv
             BindingNavigator1.BindingSource.Filter = "cust like '%" & Replace(y_n, "'", "''") & "%'"
 
         Catch ex As Exception
-            MsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message, MsgBoxStyle.Critical + vbMsgBoxRight + vbMsgBoxRtlReading, "שים לב")
+            MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.Critical + vbMsgBoxRight + vbMsgBoxRtlReading, "שים לב")
         End Try
     End Sub
 
@@ -121,7 +121,7 @@ Friend Class frmGetMorderByNituv
 
             BindingNavigator1.BindingSource.Filter = "orderNum='" & Replace(y_n, "'", "''") & "'"
         Catch ex As Exception
-            MsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message, MsgBoxStyle.Critical + vbMsgBoxRight + vbMsgBoxRtlReading, "שים לב")
+            MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.Critical + vbMsgBoxRight + vbMsgBoxRtlReading, "שים לב")
         End Try
     End Sub
 End Class

@@ -37,7 +37,7 @@ Public Class frmOrderH
     Private Sub frmOrderH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
         If OrderList.Items.Count > 0 Then
-            Question = MsgBox("נתונים לא נשמרו" & Chr(13) & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
+            Question = MsgBox("נתונים לא נשמרו" & vbCr & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
             If Question = MsgBoxResult.Cancel Then
                 e.Cancel = True
             ElseIf Question = MsgBoxResult.Yes Then
@@ -64,7 +64,7 @@ Public Class frmOrderH
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Dim Question As MsgBoxResult
         If OrderList.Items.Count > 0 Then
-            Question = MsgBox("נתונים לא נשמרו" & Chr(13) & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
+            Question = MsgBox("נתונים לא נשמרו" & vbCr & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
             If Question = MsgBoxResult.Cancel Then
                 Exit Sub
             ElseIf Question = MsgBoxResult.Yes Then
@@ -139,7 +139,7 @@ Public Class frmOrderH
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -340,12 +340,12 @@ Public Class frmOrderH
                 hardNum.Focus()
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
-                CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+                CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
             End Try
             NituvNum.Focus()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -376,7 +376,7 @@ Public Class frmOrderH
     ''' </summary>
     Private Sub Qty_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Qty.KeyPress
         Dim Keyascii As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
-        If Keyascii = 13 Then
+        If Keyascii = Keys.Enter Then
             If RadioSpkIxviro.Checked Then
                 price.Focus()
             Else
@@ -422,26 +422,26 @@ Public Class frmOrderH
     ''' </summary>
     Private Sub NituvNum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NituvNum.KeyPress
         Dim Keyascii As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
-        If Keyascii = 13 Then
+        If Keyascii = Keys.Enter Then
             WorkNum.Focus()
         End If
     End Sub
     Private Sub WorkNum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles WorkNum.KeyPress
         Dim Keyascii As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
-        If Keyascii = 13 Then
+        If Keyascii = Keys.Enter Then
             DetNote.Focus()
         End If
     End Sub
     Private Sub DetNote_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DetNote.KeyPress
         Dim Keyascii As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
-        If Keyascii = 13 Then
+        If Keyascii = Keys.Enter Then
             cmdCont2.Focus()
         End If
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Dim Question As MsgBoxResult
-        Question = MsgBox("לא ניתן לשחזר" & Chr(13) & "האם לבטל הכל?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
+        Question = MsgBox("לא ניתן לשחזר" & vbCr & "האם לבטל הכל?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
         If Question = MsgBoxResult.Yes Then
             ' Clearing first makes FormClosing skip its save prompt.
             OrderList.Items.Clear()
@@ -462,12 +462,12 @@ Public Class frmOrderH
             End If
         End If
         If OrderList.Items.Count = 0 Then
-            CMsgBox("לא ניתן לשמור" & Chr(13) & "ללא נתונים")
+            CMsgBox("לא ניתן לשמור" & vbCr & "ללא נתונים")
             Exit Sub
         End If
         Me.Focus()
         ' After this confirmation no more lines can be added to this order.
-        If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & Chr(13) & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
+        If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & vbCr & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
             Exit Sub
         End If
         Try
@@ -498,7 +498,7 @@ Public Class frmOrderH
                 newRow("orderDate") = orderDate.Text
 
                 ' Line breaks in the header note are flattened to spaces.
-                newRow("headNote") = Replace(note, Chr(13) & Chr(10), " ")
+                newRow("headNote") = Replace(note, vbCrLf, " ")
                 ' ID_DATE records the day of saving. orderDate holds the date the user picked.
                 newRow("ID_DATE") = Format(Today, "yyyy-MM-dd")
                 myDataSet.Tables("YAAF_OrderHHead").Rows.Add(newRow)
@@ -571,17 +571,17 @@ Public Class frmOrderH
                 If headSaved Then OrderList.Items.Clear()
                 Me.Close()
                 Me.Cursor = Cursors.Default
-                CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+                CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
             End Try
         Catch ex As Exception
             addToLog("err ExecuteDataLog:" & ex.Message)
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & Chr(10) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
         End Try
     End Sub
 
     Private Sub hardNum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles hardNum.KeyPress
         Dim Keyascii As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
-        If Keyascii = 13 Then
+        If Keyascii = Keys.Enter Then
             Qty.Focus()
         End If
     End Sub
@@ -668,7 +668,7 @@ Public Class frmOrderH
             WriteXlsList(OrderList, Me, True, xlsName)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -678,8 +678,8 @@ Public Class frmOrderH
     ''' </summary>
     Private Sub price_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles price.KeyPress
         Dim Keyascii As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
-        If Keyascii = 8 Then
-        ElseIf Keyascii = 13 Then
+        If Keyascii = Keys.Back Then
+        ElseIf Keyascii = Keys.Enter Then
             System.Windows.Forms.SendKeys.Send("{TAB}")
         Else
             Dim pnt As String

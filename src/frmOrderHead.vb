@@ -115,7 +115,7 @@ Friend Class FrmOrderHead
 
         Catch ex As Exception
             Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) + ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr + ex.Message)
         End Try
 
     End Sub
@@ -137,7 +137,7 @@ Friend Class FrmOrderHead
 
         Catch ex As Exception
             Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) + ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr + ex.Message)
         End Try
 
     End Sub

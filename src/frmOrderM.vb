@@ -32,7 +32,7 @@ Public Class frmOrderM
     Private Sub frmOrderM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Question As MsgBoxResult
         If OrderList.Items.Count > 0 Then
-            Question = MsgBox("נתונים לא נשמרו" & Chr(13) & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
+            Question = MsgBox("נתונים לא נשמרו" & vbCr & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
             If Question = MsgBoxResult.Cancel Then
                 e.Cancel = True
             ElseIf Question = MsgBoxResult.Yes Then
@@ -54,7 +54,7 @@ Public Class frmOrderM
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Dim Question As MsgBoxResult
         If OrderList.Items.Count > 0 Then
-            Question = MsgBox("נתונים לא נשמרו" & Chr(13) & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
+            Question = MsgBox("נתונים לא נשמרו" & vbCr & "האם לשמור?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
             If Question = MsgBoxResult.Cancel Then
                 Exit Sub
             ElseIf Question = MsgBoxResult.Yes Then
@@ -110,7 +110,7 @@ Public Class frmOrderM
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -241,7 +241,7 @@ Public Class frmOrderM
             sugName.Focus()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -277,7 +277,7 @@ Public Class frmOrderM
     ''' boxes to the quantity.
     ''' </summary>
     Private Sub NextOnEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NituvNum.KeyPress, WorkNum.KeyPress, DetNote.KeyPress, sugName.KeyPress, sugName1.KeyPress, sugName2.KeyPress, sugDet.KeyPress
-        If Microsoft.VisualBasic.Asc(e.KeyChar) <> 13 Then Exit Sub
+        If Microsoft.VisualBasic.Asc(e.KeyChar) <> Keys.Enter Then Exit Sub
         If sender Is NituvNum Then
             WorkNum.Focus()
         ElseIf sender Is WorkNum Then
@@ -300,13 +300,13 @@ Public Class frmOrderM
     ''' </summary>
     Private Sub Qty_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Qty.KeyPress
         Dim Keyascii As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
-        If Keyascii = 13 Then cmdMOk_Click(Me, e)
+        If Keyascii = Keys.Enter Then cmdMOk_Click(Me, e)
         If (Keyascii > 47 And Keyascii < 58) = False And Keyascii >= 32 Then e.Handled = True
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Dim Question As MsgBoxResult
-        Question = MsgBox("לא ניתן לשחזר" & Chr(13) & "האם לבטל הכל?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
+        Question = MsgBox("לא ניתן לשחזר" & vbCr & "האם לבטל הכל?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
         If Question = MsgBoxResult.Yes Then
             ' Clearing first makes FormClosing skip its save prompt.
             OrderList.Items.Clear()
@@ -328,11 +328,11 @@ Public Class frmOrderM
             End If
         End If
         If OrderList.Items.Count = 0 Then
-            CMsgBox("לא ניתן לשמור" & Chr(13) & "ללא נתונים")
+            CMsgBox("לא ניתן לשמור" & vbCr & "ללא נתונים")
             Exit Sub
         End If
         Me.Focus()
-        If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & Chr(13) & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
+        If MsgBox("לא ניתן להוסיף שורות לאחר סגירה" & vbCr & "להמשיך?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "ביטול") <> MsgBoxResult.Yes Then
             Exit Sub
         End If
         Try
@@ -354,7 +354,7 @@ Public Class frmOrderM
                 Dim newRow As DataRow = myDataSet.Tables("YAAF_OrderMHead").NewRow()
                 newRow("orderNum") = orderNum.Text
                 newRow("orderDate") = orderDate.Text
-                newRow("headNote") = Replace(note, Chr(13) & Chr(10), " ")
+                newRow("headNote") = Replace(note, vbCrLf, " ")
                 newRow("ID_DATE") = Format(Today, "yyyy-MM-dd")
                 myDataSet.Tables("YAAF_OrderMHead").Rows.Add(newRow)
                 adp.Update(myDataSet, "YAAF_OrderMHead")
@@ -407,11 +407,11 @@ Public Class frmOrderM
                 If headSaved Then OrderList.Items.Clear()
                 Me.Close()
                 Me.Cursor = Cursors.Default
-                CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+                CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
             End Try
         Catch ex As Exception
             addToLog("err ExecuteDataLog:" & ex.Message)
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & Chr(10) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -467,7 +467,7 @@ Public Class frmOrderM
             f.TextBox1.Text = item.SubItems(11).Text
             f.TextBox1.Enabled = True
             f.ShowDialog()
-            If y_n = "yes" Then item.SubItems(11).Text = Replace(getdet(1), Chr(13) & Chr(10), " ")
+            If y_n = "yes" Then item.SubItems(11).Text = Replace(getdet(1), vbCrLf, " ")
         End If
     End Sub
 

@@ -308,14 +308,14 @@ Public Class frmQ
 
     Private Sub qNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles qNum.KeyPress
         Select Case Asc(e.KeyChar)
-            Case 13
+            Case Keys.Enter
                 cmdDoc.Focus()
         End Select
     End Sub
 
     Private Sub qNituvNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles qNituvNum.KeyPress
         Select Case Asc(e.KeyChar)
-            Case 13
+            Case Keys.Enter
                 q_key13()
         End Select
     End Sub
@@ -416,7 +416,7 @@ Public Class frmQ
 
     Public Sub aqNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles aqNum.KeyPress
         Select Case Asc(e.KeyChar)
-            Case 13
+            Case Keys.Enter
                 Call aqnum_key13()
         End Select
     End Sub
@@ -549,7 +549,7 @@ Public Class frmQ
 
     Private Sub aqNituvNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles aqNituvNum.KeyPress
         Select Case Asc(e.KeyChar)
-            Case 13
+            Case Keys.Enter
                 aqNituvNum_key13()
         End Select
     End Sub

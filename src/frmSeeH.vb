@@ -193,8 +193,8 @@ Public Class frmSeeH
     End Sub
 
     Private Sub orderDet_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles orderDet.KeyPress
-        ' Character 13 is Enter, so pressing it runs the same search as the button.
-        If Asc(e.KeyChar) = 13 Then
+        ' Enter runs the same search as the button.
+        If Asc(e.KeyChar) = Keys.Enter Then
             If orderDet.Text <> "" Then
                 cmdFindOrderDet_Click(Me, e)
             End If
@@ -202,7 +202,7 @@ Public Class frmSeeH
     End Sub
 
     Private Sub orderHead_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles orderHead.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             If orderHead.Text <> "" Then
                 cmdFinfOrderHead_Click(Me, e)
             End If
@@ -374,7 +374,7 @@ Public Class frmSeeH
     End Sub
 
     Private Sub GetDet_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GetDet.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             If GetDet.Text <> "" Then
                 cmdFindGetDet_Click(Me, e)
             End If

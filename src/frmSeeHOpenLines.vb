@@ -51,7 +51,7 @@ Friend Class frmSeeHOpenLines
             DataGridView1.DataSource = bs
         Catch Ex As Exception
             Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & Ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & Ex.Message)
         End Try
     End Sub
 
@@ -96,7 +96,7 @@ Friend Class frmSeeHOpenLines
             BindingNavigator1.BindingSource.Filter = "orderNum like '%" & y_n.Replace("'", "''") & "%'"
             Label1.Text = Me.Text & " לפי הזמנה " & y_n
         Catch ex As Exception
-            MsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שים לב")
+            MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שים לב")
         End Try
     End Sub
 
@@ -111,7 +111,7 @@ Friend Class frmSeeHOpenLines
             BindingNavigator1.BindingSource.Filter = "cust like '%" & y_n.Replace("'", "''") & "%'"
             Label1.Text = Me.Text & " לפי לקוח " & y_n
         Catch ex As Exception
-            MsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שים לב")
+            MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שים לב")
         End Try
     End Sub
 

@@ -67,7 +67,7 @@ Friend Class frmSeeMopenLines
 
         Catch ex As Exception
             Cursor = Cursors.Default
-            CMsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message)
+            CMsgBox("התקלה הבאה אירעה" & vbCr & ex.Message)
 
         End Try
     End Sub
@@ -98,7 +98,7 @@ Friend Class frmSeeMopenLines
             Me.BindingNavigator1.BindingSource.Filter = "orderNum='" & Replace(y_n, "'", "''") & "'"
             Me.Label1.Text = Me.Text & " לפי הזמנה " & y_n
         Catch ex As Exception
-            MsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שים לב")
+            MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שים לב")
 
         End Try
     End Sub
@@ -117,7 +117,7 @@ Friend Class frmSeeMopenLines
             Me.BindingNavigator1.BindingSource.Filter = "cust like '%" & Replace(y_n, "'", "''") & "%'"
             Me.Label1.Text = Me.Text & " לפי לקוח " & y_n
         Catch ex As Exception
-            MsgBox("התקלה הבאה אירעה" & Chr(13) & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שים לב")
+            MsgBox("התקלה הבאה אירעה" & vbCr & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שים לב")
         End Try
     End Sub
 

@@ -43,15 +43,15 @@ Partial Public Class frmSeeQ
     End Sub
 
     Private Sub itemNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles itemNum.KeyPress
-        ' 13 is Enter. Enter moves from item to job and then to the find button, so the exact
-        ' search can be done from the keyboard.
-        If Asc(e.KeyChar) = 13 Then
+        ' Enter moves from item to job and then to the find button, so the exact search can be
+        ' done from the keyboard.
+        If Asc(e.KeyChar) = Keys.Enter Then
             workNum.Focus()
         End If
     End Sub
 
     Private Sub workNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles workNum.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             cmdFind.Focus()
         End If
     End Sub
@@ -163,7 +163,7 @@ Partial Public Class frmSeeQ
         val.SelectAll()
     End Sub
     Private Sub val_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles val.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             ' Enter on an empty box does nothing, without the missing-data message the button
             ' shows.
             If val.Text <> "" Then
