@@ -1,4 +1,4 @@
-''' <summary>Jobs 8 and 9: browse and open-line screens, their result screens and the views they read.</summary>
+''' <summary>Browse and open-line screens, their result screens and the views they read.</summary>
 Public Class BrowseTests
     Implements IDisposable
 

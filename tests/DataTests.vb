@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Job 2: the start's settings and the settings screen.
+''' The start's settings and the settings screen.
 ''' </summary>
 Public Class DataTests
 

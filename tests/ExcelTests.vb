@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Job 12: a screen's Excel button exports its grid (writexls) to today's file in XlsPath.</summary>
+''' <summary>A screen's Excel button exports its grid (writexls) to today's file in XlsPath.</summary>
 Public Class ExcelTests
 
     Private Function OrderLines(ByVal orderNum As String) As FrmOrderHDet

@@ -1,4 +1,4 @@
-''' <summary>Jobs 1, 3 and 13: the start behind the licence check, the licence prompt, the window menu, About.</summary>
+''' <summary>The start behind the licence check, the licence prompt, the window menu, About.</summary>
 Public Class StartTests
     <Fact>
     Public Sub StartOpensMainWindowWithItsScreens()

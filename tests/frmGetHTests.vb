@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Job 6: receive hardware (frmGetH) against a saved hardware order.</summary>
+''' <summary>Receive hardware (frmGetH) against a saved hardware order.</summary>
 Public Class frmGetHTests
     Const Order As String = "900000001"
 

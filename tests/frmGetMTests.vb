@@ -1,4 +1,4 @@
-''' <summary>Job 7: receive material (frmGetM) against a saved material order.</summary>
+''' <summary>Receive material (frmGetM) against a saved material order.</summary>
 Public Class frmGetMTests
     ''' <summary>Work data and a material order of one line (routing N1, qty ordered); its RECID.</summary>
     Private Function SeedOrder(ByVal qty As Double) As Long

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Job 4: a hardware order entered on frmOrderH, and the rules it rests on.</summary>
+''' <summary>A hardware order entered on frmOrderH, and the rules it rests on.</summary>
 Public Class frmOrderHTests
 
     ' Routing N100 (item A1) goes into the next assembly A2, whose routing is N200; N300 has no R/C quantity.

@@ -1,4 +1,4 @@
-''' <summary>Job 5: a material order entered on frmOrderM, and the rules it rests on.</summary>
+''' <summary>A material order entered on frmOrderM, and the rules it rests on.</summary>
 Public Class frmOrderMTests
 
     ' Routing N100 (item A1) goes into the next assembly A2, whose routing is N200.

@@ -1,4 +1,4 @@
-''' <summary>Jobs 10 and 11: questions asked and answered in frmQ, browsed in frmSeeQ.</summary>
+''' <summary>Questions asked and answered in frmQ, browsed in frmSeeQ.</summary>
 Public Class frmQTests
     Private ReadOnly today As String = Format(Date.Today, "yyyy-MM-dd")
 
