@@ -682,7 +682,7 @@ Public Class frmOrderH
         ElseIf Keyascii = Keys.Enter Then
             System.Windows.Forms.SendKeys.Send("{TAB}")
         Else
-            Dim pnt As String
+            Dim pnt As Integer
             ' The position of an existing decimal point, or 0 if there is none.
             pnt = InStr(1, price.Text, ".")
             If Keyascii = 46 Then
